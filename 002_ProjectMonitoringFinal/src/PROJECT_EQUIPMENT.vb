@@ -1,0 +1,7 @@
+Partial Class PROJECT_EQUIPMENT
+
+    Partial Class sprLoadProjectEquipmentSectionDataTable
+
+    End Class
+
+End Class

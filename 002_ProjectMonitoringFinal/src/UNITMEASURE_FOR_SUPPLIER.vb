@@ -1,0 +1,6 @@
+Partial Class UNITMEASURE_FOR_SUPPLIER
+    Partial Class sprLoadUnitMsrForSupplierDataTable
+
+    End Class
+
+End Class

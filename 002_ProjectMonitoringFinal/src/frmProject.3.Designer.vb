@@ -1,0 +1,4 @@
+Public Partial Class frmProject
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class
