@@ -477,24 +477,32 @@ Public Class frmBilling
             cmd.Parameters.AddWithValue("@SUBCON_INDEXER", Me.cboSubcontractors.EditValue.ToString)
             Dim oLastBilling As Object = cmd.ExecuteScalar
 
-            da = New SqlClient.SqlDataAdapter("SELECT * FROM tblSubConBillingDetails WHERE MASTER_ID = @MASTER_ID", con)
-            da.SelectCommand.Parameters.AddWithValue("@MASTER_ID", oLastBilling.ToString)
-            SetTransaction(da, trans)
-            da.Fill(ds, "details")
-            ' Each task's stored progress is reset to the figures of that remaining billing.
-            For Each drD As DataRow In ds.Tables("details").Rows
-                cmd.CommandText = "UPDATE tblProjectsDetailsSubCon SET P_PREVIOUS=@P_PREVIOUS,P_THISPERIOD=@P_THISPERIOD,P_TODATE=@P_TODATE,A_PREVIOUS=@A_PREVIOUS,A_THISPERIOD=@A_THISPERIOD,A_TODATE=@A_TODATE WHERE INDEXER=@TASK_INDEXER"
+            If IsNothing(oLastBilling) Then
+                ' With no billing left, the tasks of this one go back to zero.
+                cmd.CommandText = "UPDATE tblProjectsDetailsSubCon SET P_PREVIOUS=0,P_THISPERIOD=0,P_TODATE=0,A_PREVIOUS=0,A_THISPERIOD=0,A_TODATE=0 WHERE INDEXER IN (SELECT TASK_INDEXER FROM tblSubConBillingDetails WHERE MASTER_ID = @MASTER_ID)"
                 cmd.Parameters.Clear()
-                cmd.Parameters.AddWithValue("@P_PREVIOUS", drD.Item("P_PREVIOUS"))
-                cmd.Parameters.AddWithValue("@P_THISPERIOD", drD.Item("P_THISPERIOD"))
-                cmd.Parameters.AddWithValue("@P_TODATE", drD.Item("P_TODATE"))
-                cmd.Parameters.AddWithValue("@A_PREVIOUS", drD.Item("A_PREVIOUS"))
-                cmd.Parameters.AddWithValue("@A_THISPERIOD", drD.Item("A_THISPERIOD"))
-                cmd.Parameters.AddWithValue("@A_TODATE", drD.Item("A_TODATE"))
-
-                cmd.Parameters.AddWithValue("@TASK_INDEXER", drD.Item("TASK_INDEXER"))
+                cmd.Parameters.AddWithValue("@MASTER_ID", mIndexer)
                 cmd.ExecuteNonQuery()
-            Next
+            Else
+                da = New SqlClient.SqlDataAdapter("SELECT * FROM tblSubConBillingDetails WHERE MASTER_ID = @MASTER_ID", con)
+                da.SelectCommand.Parameters.AddWithValue("@MASTER_ID", oLastBilling.ToString)
+                SetTransaction(da, trans)
+                da.Fill(ds, "details")
+                ' Each task's stored progress is reset to the figures of that remaining billing.
+                For Each drD As DataRow In ds.Tables("details").Rows
+                    cmd.CommandText = "UPDATE tblProjectsDetailsSubCon SET P_PREVIOUS=@P_PREVIOUS,P_THISPERIOD=@P_THISPERIOD,P_TODATE=@P_TODATE,A_PREVIOUS=@A_PREVIOUS,A_THISPERIOD=@A_THISPERIOD,A_TODATE=@A_TODATE WHERE INDEXER=@TASK_INDEXER"
+                    cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("@P_PREVIOUS", drD.Item("PREVPERCENTAGE"))
+                    cmd.Parameters.AddWithValue("@P_THISPERIOD", drD.Item("THISPERIODPERCENTAGE"))
+                    cmd.Parameters.AddWithValue("@P_TODATE", drD.Item("TODATEPERCENTAGE"))
+                    cmd.Parameters.AddWithValue("@A_PREVIOUS", drD.Item("PREVAMOUNT"))
+                    cmd.Parameters.AddWithValue("@A_THISPERIOD", drD.Item("THISPERIODAMOUNT"))
+                    cmd.Parameters.AddWithValue("@A_TODATE", drD.Item("TODATEAMOUNT"))
+
+                    cmd.Parameters.AddWithValue("@TASK_INDEXER", drD.Item("TASK_INDEXER"))
+                    cmd.ExecuteNonQuery()
+                Next
+            End If
 
             cmd.CommandText = "DELETE FROM tblSubConBillingDetails WHERE MASTER_ID = @MASTER_ID"
             cmd.Parameters.Clear()
@@ -524,6 +532,9 @@ Public Class frmBilling
             Dim frm As New frmLookup
             frm.StartPosition = FormStartPosition.CenterScreen
             frm.ShowDialog()
+            If sReturn_Indexer.Length > 0 Then
+                LoadData(sReturn_Indexer)
+            End If
         End If
     End Sub
 

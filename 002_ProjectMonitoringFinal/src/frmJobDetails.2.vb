@@ -10,7 +10,7 @@ Partial Public Class frmJobDetails
     ''' load unfiltered and are shared across companies; equipment items and projects load only for
     ''' oCURRENT_COMPANY.
     ''' </summary>
-    Private Sub frmJobDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmJobDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '======SHARED
         Me.TblVendorsTableAdapter.Fill(Me.SUBCONTRACTORS.tblVendors)
         Me.SprLoadEmployeePositionsTableAdapter.Fill(Me.EMPLOYEE_POSITIONS.sprLoadEmployeePositions)

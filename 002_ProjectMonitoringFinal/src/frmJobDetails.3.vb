@@ -293,6 +293,7 @@ Partial Public Class frmJobDetails
             row.Item("INDEXER") = Guid.NewGuid.ToString
             row.Item("QUANTITY") = 1
             row.Item("UNITPRICE") = 0.0
+            row.Item("AMOUNT") = 0.0
             row.Item("BQUANTITY") = 1
             row.Item("BUNITPRICE") = 0.0
             row.Item("BAMOUNT") = 0.0
@@ -300,6 +301,7 @@ Partial Public Class frmJobDetails
             row.Item("AUNITPRICE") = 0.0
             row.Item("AAMOUNT") = 0.0
             row.Item("TYPE") = "Materials"
+            row.Item("TASK_REFERENCE") = UltraGanttView1.ActiveTask.Id
         End If
     End Sub
 

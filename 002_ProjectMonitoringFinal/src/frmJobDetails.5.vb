@@ -88,7 +88,7 @@ Partial Public Class frmJobDetails
             If Not IsNothing(changes) Then
                 For Each r As DataRow In changes.Rows
 
-                    da = New SqlDataAdapter("select * from tblProjectsDetails where indexer = @INDEXER", connection)
+                    da = New SqlDataAdapter("select * from tblProjectsDetailsEquipments where indexer = @INDEXER", connection)
                     da.SelectCommand.Parameters.AddWithValue("@INDEXER", r("indexer", DataRowVersion.Original).ToString)
                     SetTransaction(da, trans)
                     If ds.Tables.Contains("equipment") Then
@@ -253,14 +253,18 @@ Partial Public Class frmJobDetails
 
             da = New SqlDataAdapter("SELECT * FROM tblProjectTasks WHERE MASTER_ID = @PROJECT_INDEXER AND ParentTaskID IS NULL ORDER BY SEQNO", connection)
             da.SelectCommand.Parameters.AddWithValue("@PROJECT_INDEXER", cboProject.EditValue)
-            UltraGanttView1.BeginUpdate()
             da.Fill(dsMaster, "tasks")
+            UltraCalendarInfo1.Tasks.Clear()
+            Me.SprLoadProjectMaterialsSectionTableAdapter.Fill(Me.PROJECT_MATERIALS.sprLoadProjectMaterialsSection, cboProject.EditValue)
+            Me.SprLoadProjectEquipmentSectionTableAdapter.Fill(Me.PROJECT_EQUIPMENT.sprLoadProjectEquipmentSection, cboProject.EditValue)
+            Me.SprLoadProjectLaborSectionTableAdapter.Fill(Me.PROJECT_LABOR.sprLoadProjectLaborSection, cboProject.EditValue)
+            Me.SprLoadProjectSubConSectionTableAdapter.Fill(Me.SUBCON_SECTION.sprLoadProjectSubConSection, cboProject.EditValue)
 
             Dim PARENT_INDEXER As Object = Nothing
 
             PARENT_INDEXER = Nothing
             Dim nochilds As Boolean = False
-            For Each dr As DataRow In dsMaster.Tables(0).Rows
+            For Each dr As DataRow In dsMaster.Tables("tasks").Rows
                 Dim tParent As Task = Task.FromBytes(dr("AllProperties"))
                 UltraCalendarInfo1.Tasks.Add(tParent)
                 PARENT_INDEXER = dr("INDEXER")

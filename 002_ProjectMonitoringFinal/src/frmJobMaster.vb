@@ -124,8 +124,8 @@ Public Class frmJobMaster
 
         ' These settings run after InitializeComponent, so they override the designer's visibility
         ' and positions.
-        Me.UltraGanttView1.GridSettings.ColumnSettings("RowNumber").Visible = False
-        Me.UltraGanttView1.GridSettings.ColumnSettings("ConstraintDateTime").Visible = False
+        Me.UltraGanttView1.GridSettings.ColumnSettings("RowNumber").Visible = Infragistics.Win.DefaultableBoolean.False
+        Me.UltraGanttView1.GridSettings.ColumnSettings("ConstraintDateTime").Visible = Infragistics.Win.DefaultableBoolean.False
 
 
     End Sub
@@ -174,6 +174,7 @@ Public Class frmJobMaster
                     pdr("TaskPercentComplete") = dr("TaskPercentComplete")
                     pdr("AllProperties") = dr("AllProperties")
                     pdr("SEQNO") = dr("SEQNO")
+                    pdr("WITHCHILD") = dr("WITHCHILD")
                     dt.Rows.Add(pdr)
                 Next
                 Dim cb As New SqlCommandBuilder(da)
@@ -203,6 +204,7 @@ Public Class frmJobMaster
                         pdr("ParentTaskID") = dr("ParentTaskID")
                         pdr("TaskPercentComplete") = dr("TaskPercentComplete")
                         pdr("AllProperties") = dr("AllProperties")
+                        pdr("WITHCHILD") = dr("WITHCHILD")
                         Dim cb As New SqlCommandBuilder(da)
                         da.Update(ds, "proj")
                     End If
@@ -299,6 +301,7 @@ Public Class frmJobMaster
             Else
                 Dim dr As DataRow
                 dr = dsMaster.Tables("tasksmain").NewRow()
+                dr.Item("INDEXER") = curTask.Id.ToString
                 dr.Item("TaskCode") = curTask.GetCustomProperty("TaskCode")
                 dr.Item("TaskEndTime") = curTask.EndDateTime
                 dr.Item("TaskName") = curTask.Name
@@ -495,10 +498,10 @@ Public Class frmJobMaster
                     "([INDEXER],[MASTER_ID],[TYPE],[ITEM_INDEXER],[QUANTITY],[UNITPRICE]" & _
                     ",[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],[AQUANTITY],[AUNITPRICE],[AAMOUNT]" & _
                     ",[DELFLAG],[UNITMSR_INDEXER],[SPLIT],[BUNDLE],[CONVERSION],[PRICE_LINENUM],[TASK_REFERENCE]) " & _
-                    "SELECT [INDEXER],@MASTER_ID,[TYPE],[ITEM_INDEXER],[QUANTITY],[UNITPRICE]" & _
-                    ",[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0,[SEQNO]" & _
+                    "SELECT NEWID(),@MASTER_ID,[TYPE],[ITEM_INDEXER],[QUANTITY],[UNITPRICE]" & _
+                    ",[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0" & _
                     ",[DELFLAG],[UNITMSR_INDEXER],[SPLIT],[BUNDLE],[CONVERSION],[PRICE_LINENUM]," & _
-                    "@TASK_REFERENCE" & _
+                    "@TASK_REFERENCE " & _
                     "FROM tblProjectsDetails WHERE TASK_REFERENCE=@SOURCE_REFERENCE"
                 ' Parameters are cleared per statement. @MASTER_ID and @TASK_REFERENCE carry the
                 ' template ids, while @SOURCE_REFERENCE still selects by the source task's
@@ -513,8 +516,8 @@ Public Class frmJobMaster
                     "([INDEXER],[MASTER_ID],[TYPE],[ITEM_INDEXER],[QUANTITY],[UNITPRICE],[AMOUNT]" & _
                     ",[BQUANTITY],[BUNITPRICE],[BAMOUNT],[AQUANTITY],[AUNITPRICE],[AAMOUNT],[DELFLAG]" & _
                     ",[UNITMEASURE],[TASK_REFERENCE]) " & _
-                    "SELECT [INDEXER],@MASTER_ID,[TYPE],[ITEM_INDEXER],[QUANTITY],[UNITPRICE],[AMOUNT]" & _
-                    ",[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0,[SEQNO],[DELFLAG]" & _
+                    "SELECT NEWID(),@MASTER_ID,[TYPE],[ITEM_INDEXER],[QUANTITY],[UNITPRICE],[AMOUNT]" & _
+                    ",[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0,[DELFLAG]" & _
                     ",[UNITMEASURE],@TASK_REFERENCE" & _
                     " FROM tblProjectsDetailsEquipments WHERE TASK_REFERENCE=@SOURCE_REFERENCE"
                 cmd.Parameters.Clear()
@@ -529,8 +532,8 @@ Public Class frmJobMaster
             "([INDEXER],[MASTER_ID],[DESCRIPTION],[UNITMEASURE],[QUANTITY]" & _
             ",[UNITPRICE] ,[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],[AQUANTITY]" & _
             ",[AUNITPRICE],[AAMOUNT],[DELFLAG],[TASK_REFERENCE]) " & _
-            "SELECT [INDEXER],@MASTER_ID,[DESCRIPTION],[UNITMEASURE],[QUANTITY]" & _
-            ",[UNITPRICE],[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0,[SEQNO]" & _
+            "SELECT NEWID(),@MASTER_ID,[DESCRIPTION],[UNITMEASURE],[QUANTITY]" & _
+            ",[UNITPRICE],[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0" & _
             ",[DELFLAG],@TASK_REFERENCE " & _
             " FROM tblProjectsDetailsLabor WHERE TASK_REFERENCE=@SOURCE_REFERENCE"
                 cmd.Parameters.Clear()
@@ -542,6 +545,7 @@ Public Class frmJobMaster
             ' The template task rows are sent last, after all detail copies for every task.
             Dim cb As New SqlCommandBuilder(da1)
             da1.Update(ds, "jomastertmp")
+            oTrans.Commit()
             MsgBox("Successfully saved", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
@@ -568,21 +572,27 @@ Public Class frmJobMaster
             Try
                 cn.Open()
                 cmd.Connection = cn
-                cmd.CommandText = "SELECT COUNT(*) FROM tblProjectTasksTemplate WHERE MASTER_ID = @MASTER_ID"
+                cmd.CommandText = "SELECT COUNT(*) FROM tblProjectTasks WHERE MASTER_ID = @MASTER_ID"
                 cmd.Parameters.AddWithValue("@MASTER_ID", Me.cboProject.EditValue)
                 If CShort(cmd.ExecuteScalar) > 0 Then
                     MsgBox("Cannot continue, project has items already.", MsgBoxStyle.Critical)
                     Return
                 End If
 
-                da = New SqlDataAdapter("select * from tblProjectTasksTemplate WHERE INDEXER = @INDEXER", cn)
+                da = New SqlDataAdapter("select * from tblProjectTasksTemplate WHERE MASTER_ID = @INDEXER", cn)
                 da.SelectCommand.Parameters.AddWithValue("@INDEXER", sReturn_Indexer)
                 ' The chart's table is emptied before the template rows are filled into it.
                 dsMaster.Tables(0).Rows.Clear()
                 dsMaster.Tables(0).AcceptChanges()
                 da.Fill(dsMaster, "tasks")
 
-                For Each dr In ds.Tables("tasks").Rows
+                ' Save sends only tasksmain, which exists once Load has been pressed.
+                If Not dsMaster.Tables.Contains("tasksmain") Then
+                    Dim tMain As DataTable = dsMaster.Tables("tasks").Clone
+                    tMain.TableName = "tasksMain"
+                    dsMaster.Tables.Add(tMain)
+                End If
+                For Each dr In dsMaster.Tables("tasks").Rows
                     PROJECT_INDEXER = Guid.NewGuid
                     '============ DETAILS MATERIALS
                     cmd.CommandText = "INSERT INTO tblProjectsDetails " & _
@@ -590,9 +600,9 @@ Public Class frmJobMaster
                         ",[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],[AQUANTITY],[AUNITPRICE]" & _
                         ",[AAMOUNT],[DELFLAG],[UNITMSR_INDEXER],[SPLIT],[BUNDLE],[CONVERSION],[PRICE_LINENUM],[TASK_REFERENCE]) " & _
                         "SELECT NEWID(),@MASTER_ID,[TYPE],[ITEM_INDEXER],[QUANTITY],[UNITPRICE]" & _
-                        ",[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0,[SEQNO]" & _
+                        ",[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0" & _
                         ",[DELFLAG],[UNITMSR_INDEXER],[SPLIT],[BUNDLE],[CONVERSION],[PRICE_LINENUM]," & _
-                        "@TASK_REFERENCE" & _
+                        "@TASK_REFERENCE " & _
                         "FROM tblProjectsDetailsTemplate WHERE TASK_REFERENCE=@SOURCE_REFERENCE"
                     cmd.Parameters.Clear()
                     cmd.Parameters.AddWithValue("@TASK_REFERENCE", PROJECT_INDEXER)
@@ -605,7 +615,7 @@ Public Class frmJobMaster
                         ",[BQUANTITY],[BUNITPRICE],[BAMOUNT],[AQUANTITY],[AUNITPRICE],[AAMOUNT],[DELFLAG]" & _
                         ",[UNITMEASURE],[TASK_REFERENCE])" & _
                         " SELECT NEWID(),@MASTER_ID,[TYPE],[ITEM_INDEXER],[QUANTITY],[UNITPRICE],[AMOUNT]" & _
-                        ",[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0,[SEQNO],[DELFLAG]" & _
+                        ",[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0,[DELFLAG]" & _
                         ",[UNITMEASURE],@TASK_REFERENCE" & _
                         " FROM tblProjectsDetailsEquipmentsTemplate WHERE TASK_REFERENCE=@SOURCE_REFERENCE"
                     cmd.Parameters.Clear()
@@ -618,8 +628,8 @@ Public Class frmJobMaster
                         "([INDEXER],[MASTER_ID],[DESCRIPTION],[UNITMEASURE],[QUANTITY]" & _
                         ",[UNITPRICE] ,[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],[AQUANTITY]" & _
                         ",[AUNITPRICE],[AAMOUNT],[DELFLAG],[TASK_REFERENCE]) " & _
-                        "SELECT [INDEXER],@MASTER_ID,[DESCRIPTION],[UNITMEASURE],[QUANTITY]" & _
-                        ",[UNITPRICE],[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0,[SEQNO]" & _
+                        "SELECT NEWID(),@MASTER_ID,[DESCRIPTION],[UNITMEASURE],[QUANTITY]" & _
+                        ",[UNITPRICE],[AMOUNT],[BQUANTITY],[BUNITPRICE],[BAMOUNT],0,0,0" & _
                         ",[DELFLAG],@TASK_REFERENCE " & _
                         " FROM tblProjectsDetailsLaborTemplate WHERE TASK_REFERENCE=@SOURCE_REFERENCE"
                     cmd.Parameters.Clear()
@@ -627,10 +637,12 @@ Public Class frmJobMaster
                     cmd.Parameters.AddWithValue("@MASTER_ID", Me.cboProject.EditValue)
                     cmd.Parameters.AddWithValue("@SOURCE_REFERENCE", dr("INDEXER"))
                     cmd.ExecuteNonQuery()
-                    ' SetAdded is only allowed on Unchanged rows, which rows from Fill are. The
-                    ' new id keeps the row from reusing the template task's key.
-                    dr("INDEXER") = Guid.NewGuid
+                    ' SetAdded is only allowed on Unchanged rows, so the new id is accepted first. The
+                    ' task takes the id its copied lines carry as TASK_REFERENCE.
+                    dr("INDEXER") = PROJECT_INDEXER
+                    dr.AcceptChanges()
                     dr.SetAdded()
+                    dsMaster.Tables("tasksmain").ImportRow(dr)
                 Next
                 ' PerformClick runs cmdSave_Click here as if the button were pressed, so its
                 ' checks and messages apply as well.

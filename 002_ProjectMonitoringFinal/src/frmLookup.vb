@@ -198,7 +198,7 @@ Public Class frmLookup
                 Me.Close()
             ElseIf currLookup = LookupType.PROJECTREQUESTLookupItem Then
                 ' A duplicate is rejected before any database work starts.
-                Dim ItemRow() As DataRow = tblInfo.Select("ITEM_INDEXER='" + row("INDEXER").ToString + "'")
+                Dim ItemRow() As DataRow = tblInfo.Select("ITEM_INDEXER='" + row("ITEM_INDEXER").ToString + "'")
                 If ItemRow.Length > 0 Then
                     MsgBox("Cannot add this item, it is already in the list. Please try again", MsgBoxStyle.Information)
                     Exit Sub
@@ -360,7 +360,34 @@ Public Class frmLookup
     End Sub
 
     Private Sub txtProjectTemplate_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtProjectTemplate.EditValueChanged
+        SetFilter("TEMPLATENAME", txtProjectTemplate.Text)
+    End Sub
 
+    Private Sub txtItemNo_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtItemNo.EditValueChanged
+        SetFilter("ITEMNAME_NUMBER", txtItemNo.Text)
+    End Sub
+
+    Private Sub txtDescription_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDescription.EditValueChanged
+        SetFilter("PURCHASE_DESCRIPTION", txtDescription.Text)
+    End Sub
+
+    Private Sub txtItemCode_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtItemCode.EditValueChanged
+        SetFilter("ITEMNAME_NUMBER", txtItemCode.Text)
+    End Sub
+
+    Private Sub txtItemDescription_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtItemDescription.EditValueChanged
+        SetFilter("PURCHASE_DESCRIPTION", txtItemDescription.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Same rule as the billing boxes: each box replaces the filter with a contains-match.
+    ''' </summary>
+    Private Sub SetFilter(ByVal sColumn As String, ByVal sText As String)
+        Dim dv As DataView
+        dv = GridView1.DataSource
+        If Not IsNothing(dv) Then
+            dv.RowFilter = sColumn + " LIKE '%" + sText.Replace("'", "''") + "%'"
+        End If
     End Sub
 
     Private Sub txtSubConBillTransNo_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSubConBillTransNo.EditValueChanged

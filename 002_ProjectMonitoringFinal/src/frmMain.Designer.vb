@@ -318,6 +318,7 @@ Partial Class frmMain
         'RibbonPageGroup11
         '
         Me.RibbonPageGroup11.ItemLinks.Add(Me.btnSubConBilling)
+        Me.RibbonPageGroup11.ItemLinks.Add(Me.btnPercentagePerItem)
         Me.RibbonPageGroup11.Name = "RibbonPageGroup11"
         Me.RibbonPageGroup11.Text = "Main"
         '

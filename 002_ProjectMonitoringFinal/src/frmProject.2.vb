@@ -347,6 +347,7 @@ Partial Public Class frmProject
                 End If
 
                 tr.Commit()
+                sIndexer = sIndexer2
                 MsgBox("Successfully saved", MsgBoxStyle.Information)
                 ' Changes are accepted only after the commit. Each event's saved date then becomes
                 ' its Original value for the next restore.

@@ -254,8 +254,9 @@ Public Class frmRequest
                 For Each row As DataRow In d.Rows
 
                     ' Only rows with a positive requested quantity are saved, and SEQNO counts
-                    ' saved rows only. Requests of 5, 0 and 2 become SEQNO 1 and 2.
-                    If row("REQUEST") > 0 Then
+                    ' saved rows only. Requests of 5, 0 and 2 become SEQNO 1 and 2. Rows removed
+                    ' with Remove Item are skipped.
+                    If row.RowState <> DataRowState.Deleted AndAlso row("REQUEST") > 0 Then
                         dr = dt.NewRow
                         dr("INDEXER") = Guid.NewGuid.ToString
                         dr("MASTER_ID") = sid

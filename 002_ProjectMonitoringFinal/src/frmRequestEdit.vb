@@ -264,7 +264,7 @@ Public Class frmRequestEdit
 
                 For Each oRow As DataRow In oChanges.Rows
 
-                    oCmd.CommandText = "DELETE FROM tblRequestsDetails WHERE  INDEXER=@MASTER"
+                    oCmd.CommandText = "DELETE FROM tblRequestsDetails WHERE  MASTER_ID=@MASTER"
                     oCmd.Parameters.Clear()
                     oCmd.Parameters.AddWithValue("@MASTER", sCurrentIndexer)
                     oCmd.ExecuteNonQuery()
@@ -385,12 +385,12 @@ Public Class frmRequestEdit
                 ' PRICE_LINENUM, UNITMSR_INDEXER and CONVERSION set here are written back by the
                 ' detail UPDATE on save.
                 drMaster("PRICE_LINENUM") = selid
-                drMaster("BUNITPRICE") = uprice
+                drMaster("ESTIMATEDCOST") = uprice
                 drMaster("UNITMSR_INDEXER") = unitid
                 drMaster("CONVERSION") = conv
                 ' The amount is the chosen unit's cost times the requested quantity, e.g. 12.50 ×
                 ' 4 = 50.00.
-                drMaster("ESTIMATEDAMOUNT") = drMaster("BUNITPRICE") * drMaster("REQUEST")
+                drMaster("ESTIMATEDAMOUNT") = drMaster("ESTIMATEDCOST") * drMaster("REQUEST")
                 drMaster("UNITMEASURE") = uom
 
             End If

@@ -61,6 +61,28 @@ Public Class frmRequests
 
     End Sub
 
+    Private Sub txtRequestNo_EditValueChanged(sender As Object, e As EventArgs) Handles txtRequestNo.EditValueChanged
+        SetFilter("TRANSNO", txtRequestNo.Text)
+    End Sub
+
+    Private Sub txtContract_EditValueChanged(sender As Object, e As EventArgs) Handles txtContract.EditValueChanged
+        SetFilter("CONTRACTNAME", txtContract.Text)
+    End Sub
+
+    Private Sub txtPreparedBy_EditValueChanged(sender As Object, e As EventArgs) Handles txtPreparedBy.EditValueChanged
+        SetFilter("Name", txtPreparedBy.Text)
+    End Sub
+
+    ''' <summary>
+    ''' As in the project list, each box replaces the whole RowFilter with a prefix match.
+    ''' </summary>
+    Private Sub SetFilter(ByVal sColumn As String, ByVal sText As String)
+        Dim dView As DataView = CType(GridControl1.DataSource, DataView)
+        If Not IsNothing(dView) Then
+            dView.RowFilter = sColumn + " LIKE '" + Replace(sText, "'", "''") + "%'"
+        End If
+    End Sub
+
     Private Sub cmdClose_Click(sender As System.Object, e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
     End Sub
