@@ -1,0 +1,114 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports Xunit
+
+' Starts the SQL Server stand-in on a fresh database made from the schema and sample data, points
+' DBCONN at it, and runs every form on one UI thread where a timer answers each message box.
+Public Class AppFixture
+    Implements IDisposable
+
+    Public Shared Messages As New List(Of String)
+    Public Shared Answers As New Queue(Of DialogResult)
+    Public Shared Port As Integer
+    Public Shared ConnectionString As String
+    Private Shared server As Process
+    Private Shared ui As Form
+
+    Public Sub New()
+        Dim root As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "..", ".."))
+        Dim db As String = Path.Combine(Path.GetTempPath(), "pm-test-" & Guid.NewGuid.ToString & ".db")
+        Dim sql As String = Path.Combine(root, "002_ProjectMonitoringFinal", "database")
+        Dim exe As String = Path.Combine(root, "stubs", "SqlServer", "bin", "Release", "net48", "SqlServer.exe")
+        If Not File.Exists(exe) Then exe = exe.Replace(Path.Combine("bin", "Release"), Path.Combine("bin", "Debug"))
+        Dim psi As New ProcessStartInfo("mono", String.Format("""{0}"" --port 0 --db ""{1}"" ""{2}"" ""{3}""", exe, db, Path.Combine(sql, "schema.sql"), Path.Combine(sql, "sample.sql")))
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        server = Process.Start(psi)
+        Dim line As String = server.StandardOutput.ReadLine()
+        Port = CInt(line.Substring(line.LastIndexOf(":"c) + 1))
+        Dim settings = ProjectMonitoringFinal.My.MySettings.Default
+        ConnectionString = "Data Source=127.0.0.1," & Port & ";Initial Catalog=PM;User ID=sa;Password=sa;Encrypt=False;Pooling=False"
+        settings("DBCONN") = ConnectionString
+        settings("SERVER") = "127.0.0.1," & Port
+
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                ui = New Form()
+                                Dim h = ui.Handle
+                                Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+                                AddHandler timer.Tick, AddressOf AnswerMessageBoxes
+                                timer.Start()
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    Private Shared Sub AnswerMessageBoxes(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible Then
+                Messages.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                Dim buttons As Object = f.GetType.GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
+                If Answers.Count > 0 Then
+                    f.DialogResult = Answers.Dequeue()
+                ElseIf buttons.ToString.StartsWith("YesNo") Then
+                    f.DialogResult = DialogResult.Yes
+                Else
+                    f.DialogResult = DialogResult.OK
+                End If
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Runs a test's steps on the UI thread, where the forms live.</summary>
+    Public Shared Sub Run(action As Action)
+        Dim err As Exception = Nothing
+        ui.Invoke(New MethodInvoker(Sub()
+                                        Try
+                                            action()
+                                        Catch ex As Exception
+                                            err = ex
+                                        End Try
+                                    End Sub))
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    ''' <summary>Lets the UI thread handle pending events, e.g. Load and Shown of a form.</summary>
+    Public Shared Sub Pump()
+        For i As Integer = 1 To 5
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>The message boxes shown by the given steps.</summary>
+    Public Shared Function MessagesOf(action As Action) As List(Of String)
+        Messages.Clear()
+        Run(action)
+        Return New List(Of String)(Messages)
+    End Function
+
+    Public Shared Function Query(sql As String, ParamArray args() As Object) As DataTable
+        Using cn As New SqlClient.SqlConnection(ConnectionString)
+            Dim da As New SqlClient.SqlDataAdapter(sql, cn)
+            For i As Integer = 0 To args.Length - 1
+                da.SelectCommand.Parameters.AddWithValue("@p" & i, args(i))
+            Next
+            Dim t As New DataTable
+            da.Fill(t)
+            Return t
+        End Using
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If server IsNot Nothing AndAlso Not server.HasExited Then server.Kill()
+    End Sub
+End Class
+
+<CollectionDefinition("app")>
+Public Class AppCollection
+    Implements ICollectionFixture(Of AppFixture)
+End Class
