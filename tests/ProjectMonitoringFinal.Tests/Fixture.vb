@@ -14,9 +14,10 @@ Public Class AppFixture
     Public Shared ConnectionString As String
     Private Shared server As Process
     Private Shared ui As Form
+    Public Shared Restarted As New AutoResetEvent(False)
 
     Public Sub New()
-        Dim root As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "..", ".."))
+        Dim root As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(AppFixture).Assembly.Location), "..", "..", "..", "..", ".."))
         Dim db As String = Path.Combine(Path.GetTempPath(), "pm-test-" & Guid.NewGuid.ToString & ".db")
         Dim sql As String = Path.Combine(root, "002_ProjectMonitoringFinal", "database")
         Dim exe As String = Path.Combine(root, "stubs", "SqlServer", "bin", "Release", "net48", "SqlServer.exe")
@@ -32,15 +33,21 @@ Public Class AppFixture
         settings("DBCONN") = ConnectionString
         settings("SERVER") = "127.0.0.1," & Port
 
-        Dim ready As New ManualResetEvent(False)
+        ' Application.Exit (the main window's Exit and FormClosed) ends the loop: it starts again.
+        Dim ready As New AutoResetEvent(False)
         Dim t As New Thread(Sub()
-                                ui = New Form()
-                                Dim h = ui.Handle
-                                Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-                                AddHandler timer.Tick, AddressOf AnswerMessageBoxes
-                                timer.Start()
-                                ready.Set()
-                                Application.Run()
+                                Do
+                                    Dim f As New Form()
+                                    Dim h = f.Handle
+                                    ui = f
+                                    Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+                                    AddHandler timer.Tick, AddressOf AnswerMessageBoxes
+                                    timer.Start()
+                                    ready.Set()
+                                    Application.Run()
+                                    timer.Dispose()
+                                    Restarted.Set()
+                                Loop
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True
@@ -67,6 +74,9 @@ Public Class AppFixture
     ''' <summary>Runs a test's steps on the UI thread, where the forms live.</summary>
     Public Shared Sub Run(action As Action)
         Dim err As Exception = Nothing
+        Do While ui Is Nothing OrElse ui.IsDisposed
+            Thread.Sleep(20)
+        Loop
         ui.Invoke(New MethodInvoker(Sub()
                                         Try
                                             action()
@@ -112,3 +122,49 @@ End Class
 Public Class AppCollection
     Implements ICollectionFixture(Of AppFixture)
 End Class
+
+''' <summary>What the tests share: the sample's keys, the login's globals, opening forms.</summary>
+Public Module Ui
+    Public ReadOnly CompanyId As New Guid("A1000000-0000-0000-0000-000000000001")
+    Public ReadOnly WarehouseId As New Guid("A2000000-0000-0000-0000-000000000001")
+    Public ReadOnly UserId As New Guid("A3000000-0000-0000-0000-000000000001")
+    Public ReadOnly SampleProjectId As New Guid("D5392ED5-A4C5-4AA4-B06C-A0D685E0552B")
+
+    ''' <summary>Sets the globals as frmLogin sets them for the sample user ADMIN.</summary>
+    Public Sub LoginAsAdmin()
+        ProjectMonitoringFinal.Globals.oCURRENT_COMPANY = CompanyId
+        ProjectMonitoringFinal.Globals.oCURRENT_WAREHOUSE = WarehouseId
+        ProjectMonitoringFinal.Globals.CURRENT_USER = UserId.ToString
+        ProjectMonitoringFinal.Globals.sCURRENT_USER = "ADMIN"
+        ProjectMonitoringFinal.Globals.DATE_NEEDED_DAYS = 7
+    End Sub
+
+    Public Sub Pump()
+        AppFixture.Pump()
+    End Sub
+
+    ''' <summary>Shows a form as the ribbon does (without the MDI parent) and lets it load.</summary>
+    Public Function Open(Of T As {Form, New})() As T
+        LoginAsAdmin()
+        Dim f As New T
+        f.Show()
+        Pump()
+        Return f
+    End Function
+
+    Public Function Scalar(sql As String, ParamArray args() As Object) As Object
+        Dim t As DataTable = AppFixture.Query(sql, args)
+        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
+    End Function
+
+    Public Sub Execute(sql As String, ParamArray args() As Object)
+        Using cn As New SqlClient.SqlConnection(AppFixture.ConnectionString)
+            cn.Open()
+            Dim cmd As New SqlClient.SqlCommand(sql, cn)
+            For i As Integer = 0 To args.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, args(i))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+End Module
