@@ -59,7 +59,10 @@ Namespace DevExpress.XtraGrid
             AddHandler Grid.CurrentCellDirtyStateChanged, Sub()
                                                                If TypeOf Grid.CurrentCell Is DataGridViewCheckBoxCell AndAlso Grid.IsCurrentCellDirty Then Grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
                                                            End Sub
-            AddHandler Grid.CurrentCellChanged, Sub() View?.CurrentCellChanged()
+            AddHandler Grid.CurrentCellChanged, Sub()
+                                                     View?.CurrentCellChanged()
+                                                     If IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() View?.SyncRows()))
+                                                 End Sub
             AddHandler Grid.CellFormatting, Sub(s, e) View?.FormatCell(e)
             AddHandler Grid.CellParsing, Sub(s, e) View?.ParseCell(e)
             AddHandler Grid.CellContentClick, Sub(s, e) View?.CellContentClick(e)
@@ -362,6 +365,17 @@ Namespace DevExpress.XtraGrid.Views.Base
     End Class
     Public Delegate Sub CellValueChangedEventHandler(sender As Object, e As CellValueChangedEventArgs)
 
+    ' A lookup cell turns the picked display text back into the ValueMember value.
+    Friend Class LookUpCell
+        Inherits DataGridViewComboBoxCell
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+            Dim look As RepositoryItemLookUpEdit = CType(OwningColumn.Tag, GridColumn).ColumnEdit
+            Dim it = look.GetList?.Cast(Of Object).FirstOrDefault(Function(x) SameValue(FieldValue(x, look.ValueMember), formattedValue) OrElse
+                Object.Equals(FieldValue(x, look.DisplayMember)?.ToString, formattedValue?.ToString))
+            Return If(it Is Nothing, DBNull.Value, FieldValue(it, look.ValueMember))
+        End Function
+    End Class
+
     Public Class OptionsBehavior
         Public Property Editable As Boolean = True
         Public Property [ReadOnly] As Boolean
@@ -465,7 +479,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim l = List
             If l Is Nothing OrElse rowHandle < 0 OrElse rowHandle >= l.Count Then Return
             TryCast(l(rowHandle), DataRowView)?.Delete()
-            If Grid.Rows.Count <> l.Count Then CType(GridControl.BindingContext(GridControl.DataSource), CurrencyManager).Refresh()
+            SyncRows()
         End Sub
         Public Sub DeleteSelectedRows()
             Dim rows As New SortedSet(Of Integer)
@@ -485,6 +499,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             If l Is Nothing OrElse h < 0 OrElse h >= l.Count Then Return
             Try
                 TryCast(l(h), DataRowView)?.EndEdit()
+                SyncRows()
                 If Grid.Rows.Count > h Then Grid.Rows(h).ErrorText = ""
             Catch ex As Exception
                 If Grid.Rows.Count > h Then Grid.Rows(h).ErrorText = ex.Message
@@ -493,6 +508,20 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Sub CommitRow()
             If Grid.IsCurrentCellInEditMode Then Grid.EndEdit()
             UpdateCurrentRow()
+        End Sub
+        ' Mono's grid can show a committed new row twice: rebind when the row counts differ.
+        Friend Sub SyncRows()
+            Dim l = List
+            If l Is Nothing OrElse Grid.Rows.Count = l.Count OrElse Grid.DataSource Is Nothing Then Return
+            Dim f = mFocused
+            mBuilding = True
+            Try
+                CType(GridControl.BindingContext(Grid.DataSource), CurrencyManager).Refresh()
+            Finally
+                mBuilding = False
+            End Try
+            mFocused = f
+            ShowFocused()
         End Sub
         Public Sub BeginUpdate()
             Grid?.SuspendLayout()
@@ -545,8 +574,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                     If TypeOf c.ColumnEdit Is RepositoryItemCheckEdit Then
                         dc = New DataGridViewCheckBoxColumn
                     ElseIf look IsNot Nothing Then
-                        dc = New DataGridViewComboBoxColumn With {.DataSource = look.GetList, .ValueMember = look.ValueMember, .DisplayMember = look.DisplayMember,
-                            .DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing}
+                        dc = New DataGridViewComboBoxColumn With {.CellTemplate = New LookUpCell, .DataSource = look.GetList, .ValueMember = look.ValueMember,
+                            .DisplayMember = look.DisplayMember, .DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing}
                     ElseIf TypeOf c.ColumnEdit Is RepositoryItemPopupContainerEdit Then
                         dc = New DataGridViewButtonColumn With {.Text = "...", .UseColumnTextForButtonValue = True}
                     Else

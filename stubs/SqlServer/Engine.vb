@@ -27,7 +27,7 @@ End Class
 Public Class Col
     Public Name, T, Tbl, Base As String
     Public Len, Prec, Scale As Integer
-    Public Null As Boolean = True, Key, Ident As Boolean
+    Public Key, Ident As Boolean
 End Class
 
 Public Class Result
@@ -228,7 +228,7 @@ Public Module Engine
                         Hints(t(i).T) = typ
                     End If
                 End If
-            ElseIf k.K = "O"c AndAlso k.T = "+" AndAlso (IsStr(If(i > lo, t(i - 1), Nothing)) OrElse IsStr(nx)) Then
+            ElseIf k.K = "O"c AndAlso k.T = "+" AndAlso (dk = "STR" OrElse IsStr(If(i > lo, t(i - 1), Nothing)) OrElse IsStr(nx)) Then
                 s = "||" : i += 1
             Else
                 s = k.ToString() : i += 1
@@ -237,9 +237,9 @@ Public Module Engine
             End If
             If wrap > 0 AndAlso (k.K = "P"c OrElse k.K = "S"c) Then
                 s = wk & "(" & s & ")" : wrap -= 1
-            ElseIf dk IsNot Nothing AndAlso k.K = "O"c AndAlso CmpOps.Contains(k.T) Then
+            ElseIf dk IsNot Nothing AndAlso dk <> "STR" AndAlso k.K = "O"c AndAlso CmpOps.Contains(k.T) Then
                 wrap = 1 : wk = dk
-            ElseIf dk IsNot Nothing AndAlso u = "BETWEEN" Then
+            ElseIf dk IsNot Nothing AndAlso dk <> "STR" AndAlso u = "BETWEEN" Then
                 wrap = 2 : wk = dk
             ElseIf Not (wrap > 0 AndAlso (u = "AND" OrElse k.T = "=")) Then
                 wrap = 0
@@ -293,7 +293,9 @@ Public Module Engine
     Function Conv(typ As String, e As String, style As String, ByRef kind As String) As String
         Dim c = TypeCol(typ)
         Select Case c.T
-            Case "str" : Return If(style Is Nothing, "CAST(" & e & " AS TEXT)", "TFMT(" & e & "," & style & ")")
+            Case "str"
+                kind = "STR"
+                Return If(style Is Nothing, "CAST(" & e & " AS TEXT)", "TFMT(" & e & "," & style & ")")
             Case "int", "bit" : Return "CAST(" & e & " AS INTEGER)"
             Case "dec" : Return "ROUND(CAST(" & e & " AS REAL)," & c.Scale & ")"
             Case "flt" : Return "CAST(" & e & " AS REAL)"
@@ -557,7 +559,7 @@ Public Module Engine
                 r.Cols = New List(Of Col)
                 For i = 0 To rd.FieldCount - 1
                     Dim sr = sch.Rows(i), c2 As New Col With {.Name = rd.GetName(i), .Tbl = If(TypeOf sr("BaseTableName") Is String, CStr(sr("BaseTableName")), ""), .Base = If(TypeOf sr("BaseColumnName") Is String, CStr(sr("BaseColumnName")), "")}
-                    If c2.Tbl <> "" Then c2.Key = CBool(sr("IsKey")) : c2.Null = CBool(sr("AllowDBNull"))
+                    If c2.Tbl <> "" Then c2.Key = CBool(sr("IsKey"))
                     If c2.Tbl = "" AndAlso c2.Name.IndexOfAny("( *+-/".ToCharArray()) >= 0 Then c2.Name = ""
                     r.Cols.Add(c2)
                 Next

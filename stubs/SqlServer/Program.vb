@@ -59,14 +59,18 @@ Public Class Session
                 SyncLock Engine.Lk
                     Out.SetLength(0)
                     If (status And 8) <> 0 Then Tran(3) : FmtOnly = False : Browse = False
-                    Select Case typ
-                        Case &H12 : PreLogin()
-                        Case &H10 : Login()
-                        Case 1 : Hdrs() : Engine.Exec(Me, Encoding.Unicode.GetString(P, Pos, P.Length - Pos), Nothing, False)
-                        Case 3 : Rpc()
-                        Case 14 : Tm()
-                        Case 6 : Done(&HFD, &H20, 0, 0)
-                    End Select
+                    Try
+                        Select Case typ
+                            Case &H12 : PreLogin()
+                            Case &H10 : Login()
+                            Case 1 : Hdrs() : Engine.Exec(Me, Encoding.Unicode.GetString(P, Pos, P.Length - Pos), Nothing, False)
+                            Case 3 : Rpc()
+                            Case 14 : Tm()
+                            Case 6 : Done(&HFD, &H20, 0, 0)
+                        End Select
+                    Catch ex As Exception
+                        Out.SetLength(0) : Err(ex.Message) : Done(&HFD, 2, 0, 0)
+                    End Try
                 End SyncLock
                 Send(st)
             Loop
