@@ -367,6 +367,18 @@ Namespace DevExpress.XtraEditors
         Private mHome As Control
         Private mDock As DockStyle
         Private mSize As Size
+        Private mFilter As OutsideClick
+        ' A mouse press outside the drop-down closes it without a result.
+        Private Class OutsideClick
+            Implements IMessageFilter
+            Public Edit As PopupBaseEdit
+            Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+                If (m.Msg = &H201 OrElse m.Msg = &H204 OrElse m.Msg = &HA1) AndAlso Edit.mDrop IsNot Nothing AndAlso Not Edit.mDrop.Bounds.Contains(Control.MousePosition) Then
+                    Edit.mDrop.BeginInvoke(New MethodInvoker(Sub() Edit.ClosePopupCore(False)))
+                End If
+                Return False
+            End Function
+        End Class
         Friend Sub ShowPopupAt(r As Rectangle, owner As Form)
             Dim p = TryCast(mProps, RepositoryItemPopupContainerEdit)
             If p Is Nothing OrElse p.PopupControl Is Nothing OrElse mDrop IsNot Nothing Then Return
@@ -383,7 +395,10 @@ Namespace DevExpress.XtraEditors
             pc.Visible = True
             pc.OwnerEdit = Me
             AddHandler mDrop.Deactivate, Sub() ClosePopupCore(False)
-            mDrop.Show(owner)
+            AddHandler mDrop.FormClosed, Sub() ClosePopupCore(False)
+            mFilter = New OutsideClick With {.Edit = Me}
+            Application.AddMessageFilter(mFilter)
+            mDrop.Show(If(owner?.MdiParent, owner))
             For Each g In pc.Controls.OfType(Of XtraGrid.GridControl)
                 g.BeginInvoke(New MethodInvoker(Sub() g.View?.ShowFocused()))
             Next
@@ -398,13 +413,14 @@ Namespace DevExpress.XtraEditors
         Private Sub ClosePopupCore(accept As Boolean)
             If mDrop Is Nothing Then Return
             Dim d = mDrop : mDrop = Nothing
+            Application.RemoveMessageFilter(mFilter)
             Dim p As RepositoryItemPopupContainerEdit = mProps
             Dim pc = p.PopupControl
             pc.OwnerEdit = Nothing
             pc.Visible = False
             d.Controls.Remove(pc)
             pc.Dock = mDock : pc.Size = mSize
-            mHome?.Controls.Add(pc)
+            If mHome IsNot Nothing AndAlso Not mHome.IsDisposed Then mHome.Controls.Add(pc)
             d.Close() : d.Dispose()
             If accept Then
                 Dim e As New QueryResultValueEventArgs(mValue)

@@ -14,7 +14,7 @@ Namespace DevExpress.XtraGrid
         Inherits UserControl
         Implements ISupportInitialize
         Public Const InvalidRowHandle As Integer = Integer.MinValue
-        Friend ReadOnly Grid As New DataGridView With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .AllowUserToAddRows = False,
+        Friend ReadOnly Grid As New GridBox With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .AllowUserToAddRows = False,
             .AllowUserToDeleteRows = False, .RowHeadersWidth = 24, .BackgroundColor = SystemColors.Window}
         Friend ReadOnly BandBar As New Panel With {.Dock = DockStyle.Top, .Height = 20, .Visible = False}
         Friend ReadOnly NewRowBar As New Label With {.Dock = DockStyle.Top, .Height = 20, .Visible = False, .Text = "Click here to add a new row",
@@ -89,6 +89,7 @@ Namespace DevExpress.XtraGrid
             End Get
             Set(value As Object)
                 mDataSource = value
+                View?.EnsureColumns()
                 Rebuild()
             End Set
         End Property
@@ -125,6 +126,10 @@ Namespace DevExpress.XtraGrid
         End Sub
         Friend Sub Redraw()
             BandBar.Invalidate() : Footer.Invalidate()
+        End Sub
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            Rebuild()
         End Sub
         ' Leaving the grid (e.g. for a Save button) posts the cell and the row being edited.
         Protected Overrides Sub OnLeave(e As EventArgs)
@@ -167,6 +172,19 @@ Namespace DevExpress.XtraGrid
             mInit -= 1
             Rebuild()
         End Sub
+    End Class
+
+    ' In a read-only grid Enter keeps the focused row (it only raises KeyUp).
+    Friend Class GridBox
+        Inherits DataGridView
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            If keyData = Keys.Enter AndAlso [ReadOnly] Then Return True
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If e.KeyData = Keys.Enter AndAlso [ReadOnly] Then Return True
+            Return MyBase.ProcessDataGridViewKey(e)
+        End Function
     End Class
 
     Public Class GridSummaryItem
@@ -548,20 +566,30 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return False
         End Function
 
+        ' A view without designer columns gets one column per field of the data source.
+        Friend Sub EnsureColumns()
+            Dim ds = GridControl?.DataSource
+            If ds Is Nothing OrElse GridControl.Initializing OrElse Not (Columns.Count = 0 OrElse mAutoColumns) Then Return
+            Dim props = ListBindingHelper.GetListItemProperties(ds)
+            If Columns.Count = props.Count AndAlso Columns.All(Function(c) props.Find(c.FieldName, False) IsNot Nothing) Then Return
+            Dim b = mBuilding
+            mBuilding = True
+            Columns.Clear()
+            For i = 0 To props.Count - 1
+                Columns.Add(New GridColumn With {.FieldName = props(i).Name, .Caption = props(i).Name, .Name = "col" & props(i).Name, .VisibleIndex = i})
+            Next
+            mBuilding = b
+            mAutoColumns = True
+        End Sub
+
         ' Lays the DataGridView out from the columns (designer or made from the data source) and binds it.
         Friend Sub Build()
             Dim g = Grid, gc = GridControl
             If g Is Nothing OrElse gc.Initializing Then Return
             mBuilding = True
             Try
+                EnsureColumns()
                 Dim props = If(gc.DataSource Is Nothing, Nothing, ListBindingHelper.GetListItemProperties(gc.DataSource))
-                If props IsNot Nothing AndAlso (Columns.Count = 0 OrElse mAutoColumns) AndAlso Not Columns.Any(Function(c) props.Find(c.FieldName, True) IsNot Nothing AndAlso Not mAutoColumns) Then
-                    Columns.Clear()
-                    For i = 0 To props.Count - 1
-                        Columns.Add(New GridColumn With {.FieldName = props(i).Name, .Caption = props(i).Name, .Name = "col" & props(i).Name, .VisibleIndex = i})
-                    Next
-                    mAutoColumns = True
-                End If
                 Dim f = mFocused
                 g.DataSource = Nothing
                 g.Columns.Clear()
@@ -640,10 +668,12 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim te = TryCast(c.ColumnEdit, RepositoryItemTextEdit)
             Dim s = TryCast(e.Value, String)
             If s Is Nothing Then Return
-            If s.Trim = "" Then
+            If e.DesiredType Is GetType(String) Then Return
+            Dim v = If(te Is Nothing OrElse s.Trim = "", Nothing, te.ParseText(s))
+            If s.Trim = "" OrElse (te IsNot Nothing AndAlso v Is Nothing) Then
                 e.Value = DBNull.Value : e.ParsingApplied = True
             ElseIf te IsNot Nothing AndAlso te.Mask.MaskType <> Mask.MaskType.None Then
-                e.Value = Convert.ChangeType(te.ParseText(s), e.DesiredType) : e.ParsingApplied = True
+                e.Value = Convert.ChangeType(v, e.DesiredType) : e.ParsingApplied = True
             ElseIf e.DesiredType Is GetType(Decimal) OrElse e.DesiredType Is GetType(Double) Then
                 Dim d As Decimal
                 If Decimal.TryParse(s, Globalization.NumberStyles.Any, Nothing, d) Then e.Value = Convert.ChangeType(d, e.DesiredType) : e.ParsingApplied = True

@@ -94,8 +94,8 @@ Namespace DevExpress.LookAndFeel
         End Sub
 
         Friend Shared Sub Apply(c As Control, s As Skins.SkinContainer, top As Boolean)
-            If top OrElse TypeOf c Is ButtonBase OrElse TypeOf c Is TabPage OrElse TypeOf c Is XtraBars.Ribbon.RibbonControl Then
-                c.BackColor = If(TypeOf c Is ButtonBase, s.Btn, s.Back)
+            If top OrElse TypeOf c Is Button OrElse TypeOf c Is TabPage OrElse TypeOf c Is XtraBars.Ribbon.RibbonControl Then
+                c.BackColor = If(TypeOf c Is Button, s.Btn, s.Back)
                 c.ForeColor = s.Fore
             End If
             For Each ch As Control In c.Controls

@@ -39,6 +39,7 @@ Namespace DevExpress.XtraTabbedMdi
                 tp = New TabPage(f.Text) With {.Tag = f}
                 tabs.TabPages.Add(tp)
                 f.FormBorderStyle = FormBorderStyle.None
+                f.Dock = DockStyle.Fill
                 AddHandler f.TextChanged, Sub() tp.Text = f.Text
                 AddHandler f.FormClosed, Sub()
                                              tabs.TabPages.Remove(tp)
@@ -46,7 +47,6 @@ Namespace DevExpress.XtraTabbedMdi
                                          End Sub
             End If
             strip.Visible = True
-            f.WindowState = FormWindowState.Maximized
             tabs.SelectedTab = tp
         End Sub
 
