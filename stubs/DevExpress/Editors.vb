@@ -291,7 +291,8 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
         Public Function GetSelectedDataRow() As Object
-            Return Properties.GetItemByValue(mValue)
+            Dim it = Properties.GetItemByValue(mValue)
+            Return If(TypeOf it Is DataRowView, CType(it, DataRowView).Row, it)
         End Function
         Protected Overrides Sub ApplyProperties()
             Box.Enabled = Not Properties.ReadOnly

@@ -64,7 +64,6 @@ Namespace DevExpress.XtraGrid
                                                      If IsHandleCreated Then BeginInvoke(New MethodInvoker(Sub() View?.SyncRows()))
                                                  End Sub
             AddHandler Grid.CellFormatting, Sub(s, e) View?.FormatCell(e)
-            AddHandler Grid.CellParsing, Sub(s, e) View?.ParseCell(e)
             AddHandler Grid.CellContentClick, Sub(s, e) View?.CellContentClick(e)
         End Sub
 
@@ -384,6 +383,16 @@ Namespace DevExpress.XtraGrid.Views.Base
     Public Delegate Sub CellValueChangedEventHandler(sender As Object, e As CellValueChangedEventArgs)
 
     ' A lookup cell turns the picked display text back into the ValueMember value.
+    ' Mono's DataGridView raises no CellParsing: the cell runs the view's parsing itself.
+    Friend Class TextCell
+        Inherits DataGridViewTextBoxCell
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+            Dim e As New DataGridViewCellParsingEventArgs(RowIndex, ColumnIndex, formattedValue, ValueType, cellStyle)
+            CType(OwningColumn.Tag, GridColumn).View.ParseCell(e)
+            Return If(e.ParsingApplied, e.Value, MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter))
+        End Function
+    End Class
+
     Friend Class LookUpCell
         Inherits DataGridViewComboBoxCell
         Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
@@ -607,7 +616,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     ElseIf TypeOf c.ColumnEdit Is RepositoryItemPopupContainerEdit Then
                         dc = New DataGridViewButtonColumn With {.Text = "...", .UseColumnTextForButtonValue = True}
                     Else
-                        dc = New DataGridViewTextBoxColumn
+                        dc = New DataGridViewTextBoxColumn With {.CellTemplate = New TextCell}
                     End If
                     If props IsNot Nothing AndAlso props.Find(c.FieldName, True) IsNot Nothing Then dc.DataPropertyName = props.Find(c.FieldName, True).Name
                     dc.HeaderText = c.Caption

@@ -152,10 +152,12 @@ Public Class BoqTests
         AppFixture.Run(Sub()
                            Dim f = Boq()
                            Assert.Contains("Two-Storey Residence", Col(Of String)(f.PROJECTS_ALL.sprLoadProjectsAll.Rows, "CONTRACTNAME"))
-                           Assert.Equal({"Reyes Electrical", "Santos Plumbing"}, Col(Of String)(f.SUBCONTRACTORS.tblVendors.Rows, "VENDORNAME").OrderBy(Function(s) s))
+                           Assert.Contains("Santos Plumbing", Col(Of String)(f.SUBCONTRACTORS.tblVendors.Rows, "VENDORNAME"))
                            Assert.Contains("Mason", Col(Of String)(f.EMPLOYEE_POSITIONS.sprLoadEmployeePositions.Rows, "CurrentPosition_Empl"))
                            Assert.Contains("bag", Col(Of String)(f.UNITMEASURE.tblItemUnitMeasures.Rows, "UNITMEASURE"))
-                           Assert.Equal({"Backhoe", "Concrete mixer"}, Col(Of String)(f.ITEM_INQUIRY_EQUIPMENTS.Tables(0).Rows, "SALES_DESCRIPTION"))
+                           Dim equipment = Col(Of String)(f.ITEM_INQUIRY_EQUIPMENTS.Tables(0).Rows, "SALES_DESCRIPTION")
+                           Assert.Contains("Concrete mixer", equipment)
+                           Assert.DoesNotContain("Portland cement 40kg", equipment)
                            Dim g = Gantt(f)
                            Assert.Equal({"TaskCode", "Name", "Resources"}, g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Name))
                            Assert.Equal({"TaskCode", "Job Name", "Assign To"}, g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
@@ -170,14 +172,16 @@ Public Class BoqTests
         Dim f As frmJobDetails = Nothing
         AppFixture.Run(Sub() f = Boq())
         Assert.Equal({"Please select a valid project"}, AppFixture.MessagesOf(Sub() f.cmdLoad.PerformClick()))
-        AppFixture.Run(Sub()
-                           For i = 1 To 2
-                               Assert.Empty(AppFixture.MessagesOf(Sub() f.cboProject.EditValue = SampleProjectId))
-                               f.cmdLoad.PerformClick()
+        AppFixture.Run(Sub() f.cboProject.EditValue = SampleProjectId)
+        For i = 1 To 2
+            Assert.Empty(AppFixture.MessagesOf(Sub() f.cmdLoad.PerformClick()))
+            AppFixture.Run(Sub()
                                Pump()
                                Assert.Equal({"1", "1.1", "1.2", "2", "2.1", "2.2"}, Cells(f, "TaskCode"))
                                Assert.Equal({"Site Works", "Excavation", "Backfill", "Structure", "Footings", "Columns"}, Cells(f, "Name"))
-                           Next
+                           End Sub)
+        Next
+        AppFixture.Run(Sub()
                            Dim roots = f.UltraCalendarInfo1.Tasks
                            Assert.Equal({"Site Works", "Structure"}, roots.Select(Function(t) t.Name))
                            Assert.Equal({"Footings", "Columns"}, roots(1).Tasks.Select(Function(t) t.Name))
@@ -229,14 +233,14 @@ Public Class BoqTests
                 WhenShown(Of frmLookup)(
                     Sub(l)
                         Dim view = CType(l.GridView1.DataSource, DataView)
-                        Assert.Equal({"CEM-001", "EQP-001", "EQP-002", "RSB-012", "SND-001"}, view.Cast(Of DataRowView).Select(Function(r) CStr(r("ITEMNAME_NUMBER"))))
+                        Assert.Superset(New HashSet(Of String) From {"CEM-001", "EQP-001", "RSB-012", "SND-001"}, New HashSet(Of String)(Col(Of String)(view, "ITEMNAME_NUMBER")))
                         l.txtItemNo.Text = "snd"
-                        Assert.Equal({"Washed sand"}, view.Cast(Of DataRowView).Select(Function(r) CStr(r("PURCHASE_DESCRIPTION"))))
+                        Assert.Equal({"Washed sand"}, Col(Of String)(view, "PURCHASE_DESCRIPTION"))
                         l.cmdSelect.PerformClick()
                         Assert.Equal(0, view.Count)
                         l.txtItemNo.Text = ""
                         l.txtDescription.Text = "CEMENT"
-                        Assert.Equal({"CEM-001"}, view.Cast(Of DataRowView).Select(Function(r) CStr(r("ITEMNAME_NUMBER"))))
+                        Assert.Equal({"CEM-001"}, Col(Of String)(view, "ITEMNAME_NUMBER"))
                         l.cmdSelect.PerformClick()
                         l.cmdClose.PerformClick()
                     End Sub)

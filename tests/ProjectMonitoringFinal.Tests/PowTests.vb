@@ -10,7 +10,6 @@ Public Class PowTests
     Private Shared ReadOnly Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
     Private Shared ReadOnly Cement As New Guid("B3000000-0000-0000-0000-000000000001")
     Private Shared ReadOnly Bag As New Guid("B2000000-0000-0000-0000-000000000002")
-    Private Shared dialogError As Exception
 
     ' A contract of the branch with tasks "code|name|parent code", one after another from 1 Feb 2027, two days each.
     Private Shared Function AddContract(name As String, ParamArray tasks() As String) As Guid
@@ -54,10 +53,6 @@ Public Class PowTests
     Private Shared Function Grid(f As frmJobMaster) As DataGridView
         Pump()
         Return CType(CType(f.UltraGanttView1.Controls(0), SplitContainer).Panel1.Controls(0), DataGridView)
-    End Function
-
-    Private Shared Function Main(f As frmJobMaster) As DataSet
-        Return CType(GetType(frmJobMaster).GetField("dsMaster", Flags).GetValue(f), DataSet)
     End Function
 
     ' The chart's tasks, depth first, each indented two spaces per level.
@@ -112,47 +107,46 @@ Public Class PowTests
         Pump()
     End Sub
 
-    ' Acts on the first visible modal form of type T that matches, once it shows; a failed assertion is kept in dialogError.
-    Private Shared Sub WhenShown(Of T As Form)(act As Action(Of T), Optional match As Func(Of T, Boolean) = Nothing)
-        dialogError = Nothing
-        Dim tm As New Timer With {.Interval = 50}
+    ' Clicks the button and acts on the modal form of type T it opens (the first visible one that matches), then closes that form.
+    Private Shared Function ClickModal(Of T As Form)(b As DevExpress.XtraEditors.SimpleButton, act As Action(Of T), Optional match As Func(Of T, Boolean) = Nothing) As List(Of String)
+        Dim err As Exception = Nothing, shown = False, tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
                                 Dim d = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible AndAlso (match Is Nothing OrElse match(x)))
                                 If d Is Nothing Then Return
-                                tm.Dispose()
+                                tm.Stop()
+                                shown = True
                                 Try
                                     act(d)
                                 Catch ex As Exception
-                                    dialogError = ex
+                                    err = ex
                                 End Try
                                 If d.Visible Then d.Close()
                             End Sub
         tm.Start()
-    End Sub
+        Dim m = Click(b)
+        tm.Dispose()
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+        Assert.True(shown)
+        Return m
+    End Function
 
     ' Answers the "Enter Template Name" prompt with the given name.
     Private Shared Function SaveTemplate(f As frmJobMaster, name As String) As List(Of String)
-        WhenShown(Of Form)(Sub(d)
-                               Assert.Contains(d.Controls.OfType(Of Label), Function(l) l.Text = "Enter Template Name")
-                               d.Controls.OfType(Of TextBox).Single.Text = name
-                               d.Controls.OfType(Of Button).Single(Function(b) b.Text = "OK").PerformClick()
-                           End Sub, Function(d) d.Text = "Project Template")
-        Dim m = Click(f.cmdSaveTemplate)
-        If dialogError IsNot Nothing Then Throw dialogError
-        Return m
+        Return ClickModal(Of Form)(f.cmdSaveTemplate, Sub(d)
+                                                          Assert.Contains(d.Controls.OfType(Of Label), Function(l) l.Text = "Enter Template Name")
+                                                          d.Controls.OfType(Of TextBox).Single.Text = name
+                                                          d.Controls.OfType(Of Button).Single(Function(b) b.Text = "OK").PerformClick()
+                                                      End Sub, Function(d) d.Text = "Project Template")
     End Function
 
     <Fact>
     Public Sub Open_OffersTheBranchContractsAndTeams_AndShowsAnEmptyChartWithTheCodedColumns()
-        Dim mine = AddContract("T11 Open")
-        Dim other As Guid = Guid.NewGuid
-        Execute("INSERT INTO tblProjectsMaster (INDEXER, BRANCH_INDEXER, CONTRACTNAME, ACTIVE, DELFLAG) VALUES (@p0, @p1, 'T11 Elsewhere', 1, 0)", other, Guid.NewGuid)
+        AddContract("T11 Open")
+        Execute("INSERT INTO tblProjectsMaster (INDEXER, BRANCH_INDEXER, CONTRACTNAME, ACTIVE, DELFLAG) VALUES (NEWID(), @p0, 'T11 Elsewhere', 1, 0)", Guid.NewGuid)
         Execute("INSERT INTO tblProjectTeams (INDEXER, TEAM, BRANCH_INDEXER, ACTIVE) VALUES (NEWID(), 'T11 Crew', @p0, 1), (NEWID(), 'T11 Idle', @p0, 0), (NEWID(), 'T11 Abroad', @p1, 1)", CompanyId, Guid.NewGuid)
         AppFixture.Run(Sub()
-                           Dim m As New List(Of String)
                            Dim f As frmJobMaster = Nothing
-                           m = AppFixture.MessagesOf(Sub() f = Pow())
-                           Assert.Empty(m)
+                           Assert.Empty(AppFixture.MessagesOf(Sub() f = Pow()))
                            Dim contracts = CType(f.cboProject.Properties.DataSource, BindingSource).Cast(Of DataRowView).Select(Function(r) CStr(r("CONTRACTNAME"))).ToList
                            Assert.Contains("T11 Open", contracts)
                            Assert.Contains("Two-Storey Residence", contracts)
@@ -211,6 +205,7 @@ Public Class PowTests
                                                              Edit(g, "", "Name", "Roof")
                                                              Press(f, "Roof", Keys.Alt Or Keys.Shift Or Keys.Right)
                                                              g = Grid(f)
+                                                             ' The stand-in on Mono reports a cell left only after an edit: Roof is edited so its new parent is recorded.
                                                              Edit(g, "Roof", "PercentComplete", "25")
                                                              Edit(g, "Walls", "PercentComplete", "10")
                                                              Press(f, "Pour", Keys.Delete)
@@ -273,14 +268,12 @@ Public Class PowTests
                            Dim f = Pow()
                            Load(f, c)
                            Dim pages = 0, lines As List(Of String()) = Nothing
-                           WhenShown(Of Printing.UltraPrintPreviewDialog)(Sub(d)
-                                                                              Assert.Same(f.UltraGanttViewPrintDocument1, d.Document)
-                                                                              pages = d.Controls.OfType(Of FlowLayoutPanel).Single.Controls.OfType(Of PictureBox).Count
-                                                                              lines = CType(GetType(UltraGanttView).GetMethod("PrintLines", Flags).Invoke(f.UltraGanttView1, Nothing), List(Of String()))
-                                                                          End Sub)
-                           Assert.Empty(Click(f.cmdPrint))
-                           If dialogError IsNot Nothing Then Throw dialogError
-                           Assert.Equal("T11 Print" & vbCrLf & " Gantt View" & vbCrLf, f.UltraGanttViewPrintDocument1.Header.TextCenter)
+                           Assert.Empty(ClickModal(Of Printing.UltraPrintPreviewDialog)(f.cmdPrint, Sub(d)
+                                                                                                        Assert.Same(f.UltraGanttViewPrintDocument1, d.Document)
+                                                                                                        Assert.Equal("T11 Print" & vbCrLf & " Gantt View" & vbCrLf, f.UltraGanttViewPrintDocument1.Header.TextCenter)
+                                                                                                        pages = d.Controls.OfType(Of FlowLayoutPanel).Single.Controls.OfType(Of PictureBox).Count
+                                                                                                        lines = CType(GetType(UltraGanttView).GetMethod("PrintLines", Flags).Invoke(f.UltraGanttView1, Nothing), List(Of String()))
+                                                                                                    End Sub))
                            Assert.Equal(1, pages)
                            Dim name = Array.IndexOf(lines(0), "Job Name")
                            Assert.Equal({"Framing", "    Studs"}, lines.Skip(1).Select(Function(l) l(name)))
@@ -327,22 +320,20 @@ Public Class PowTests
                 "(@p0, @p2, 'M', 'Mobilize', '2027-03-01T00:00:00', '2027-03-03T00:00:00', '2.00:00:00', 0, 1, 0), (@p1, @p2, 'D', 'Demobilize', '2027-03-03T00:00:00', '2027-03-04T00:00:00', '1.00:00:00', 0, 2, 0)", mob, demob, tpl)
         AddLines("Template", tpl, mob)
         Dim busy = AddContract("T11 Busy", "1|Existing|")
-        Dim pick = Sub(filter As String)
-                       WhenShown(Of frmLookup)(Sub(d)
-                                                   Dim names = Function() CType(d.GridView1.DataSource, DataView).Cast(Of DataRowView).Select(Function(r) CStr(r("TEMPLATENAME"))).ToList
-                                                   Assert.Contains("T11 Spare", names())
-                                                   d.txtProjectTemplate.Text = filter
-                                                   Assert.Equal({"T11 Kit", "T11 Other Kit"}, names().Where(Function(n) n.StartsWith("T11")))
-                                                   d.GridView1.FocusedRowHandle = names().IndexOf("T11 Kit")
-                                                   d.cmdSelect.PerformClick()
-                                               End Sub)
-                   End Sub
+        Dim pick = Function(filter As String) As Action(Of frmLookup)
+                       Return Sub(d)
+                                  Dim names = Function() CType(d.GridView1.DataSource, DataView).Cast(Of DataRowView).Select(Function(r) CStr(r("TEMPLATENAME"))).ToList
+                                  Assert.Contains("T11 Spare", names())
+                                  d.txtProjectTemplate.Text = filter
+                                  Assert.Equal({"T11 Kit", "T11 Other Kit"}, names().Where(Function(n) n.StartsWith("T11")))
+                                  d.GridView1.FocusedRowHandle = names().IndexOf("T11 Kit")
+                                  d.cmdSelect.PerformClick()
+                              End Sub
+                   End Function
         AppFixture.Run(Sub()
                            Dim f = Pow()
                            Load(f, busy)
-                           pick("Kit")
-                           Assert.Equal({"Cannot continue, project has items already."}, Click(f.cmdLoadTemplate))
-                           If dialogError IsNot Nothing Then Throw dialogError
+                           Assert.Equal({"Cannot continue, project has items already."}, ClickModal(f.cmdLoadTemplate, pick("Kit")))
                            Assert.Equal({"Existing"}, Tree(f))
                            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tblProjectTasks WHERE MASTER_ID = @p0", busy)))
                            f.Close()
@@ -350,9 +341,7 @@ Public Class PowTests
                                Dim c = AddContract("T11 Fresh " & pressLoad)
                                f = Pow()
                                If pressLoad Then Load(f, c) Else Choose(f, c)
-                               pick("kit")
-                               Assert.Equal({"Successfully saved."}, Click(f.cmdLoadTemplate))
-                               If dialogError IsNot Nothing Then Throw dialogError
+                               Assert.Equal({"Successfully saved."}, ClickModal(f.cmdLoadTemplate, pick("kit")))
                                Assert.Equal({"Mobilize", "Demobilize"}, Tree(f))
                                f.Close()
                                Dim tasks = AppFixture.Query("SELECT TaskName, INDEXER, TaskCode, TaskDuration FROM tblProjectTasks WHERE MASTER_ID = @p0 ORDER BY SEQNO", c).Rows.Cast(Of DataRow).ToList
@@ -361,6 +350,7 @@ Public Class PowTests
                                Assert.Empty(tasks.Select(Function(r) r(1)).Intersect({CObj(mob), demob}))
                                Dim copies = Lines("", c)
                                Assert.Equal({"", "Equipments", "Labor"}, copies.Select(Function(l) l(0)))
+                               Assert.Equal({2500D, 16000D, 3500D}, copies.Select(Function(l) CDec(l(3))))
                                Assert.All(copies, Sub(l)
                                                       Assert.Equal(tasks(0)(1), l(1))
                                                       Assert.Equal(0D, CDec(l(4)))
