@@ -142,6 +142,7 @@ Namespace Infragistics.Win.UltraWinGanttView
             AddHandler _grid.CellBeginEdit, Sub(s, e) _editText = CStr(_grid(e.ColumnIndex, e.RowIndex).Value)
             AddHandler _grid.CellValidating, AddressOf GridCellValidating
             AddHandler _grid.CellValidated, AddressOf GridCellValidated
+            AddHandler _grid.CellLeave, AddressOf GridCellValidated ' mono raises CellValidated only after an edit
             AddHandler _grid.CellEndEdit, Sub(s, e) FillRow(e.RowIndex)
             AddHandler _grid.EditingControlShowing, Sub(s, e) If TypeOf e.Control Is ComboBox Then CType(e.Control, ComboBox).DropDownStyle = ComboBoxStyle.DropDown
             AddHandler _grid.DataError, Sub(s, e) e.ThrowException = False

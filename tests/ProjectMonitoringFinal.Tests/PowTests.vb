@@ -205,8 +205,6 @@ Public Class PowTests
                                                              Edit(g, "", "Name", "Roof")
                                                              Press(f, "Roof", Keys.Alt Or Keys.Shift Or Keys.Right)
                                                              g = Grid(f)
-                                                             ' The stand-in on Mono reports a cell left only after an edit: Roof is edited so its new parent is recorded.
-                                                             Edit(g, "Roof", "PercentComplete", "25")
                                                              Edit(g, "Walls", "PercentComplete", "10")
                                                              Press(f, "Pour", Keys.Delete)
                                                          End Sub)
