@@ -15,7 +15,6 @@ Public Class BoqTests
     Private Shared ReadOnly Reyes As New Guid("B5000000-0000-0000-0000-000000000001")
     Private Shared ReadOnly Santos As New Guid("B5000000-0000-0000-0000-000000000002")
     Private Shared ReadOnly Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
-    Private Shared dialogError As Exception
 
     ' A contract of its own, its tasks saved as POW saves them (Task.Save in AllProperties): Foundation (WITHCHILD) over
     ' Footings and Slab, then Roofing. Footings: cement 4 x 250 (budget 900, actual 850, 3 used) and rebar 10 x 320
@@ -111,24 +110,6 @@ Public Class BoqTests
 
     Private Shared Sub ClickLink(l As LinkLabel)
         GetType(LinkLabel).GetMethod("OnLinkClicked", Flags).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
-    End Sub
-
-    ' Acts on the modal form of type T once it shows; a failed assertion closes it and is kept in dialogError.
-    Private Shared Sub WhenShown(Of T As Form)(act As Action(Of T))
-        dialogError = Nothing
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                If f Is Nothing Then Return
-                                tm.Dispose()
-                                Try
-                                    act(f)
-                                Catch ex As Exception
-                                    dialogError = ex
-                                End Try
-                                If f.Visible Then f.Close()
-                            End Sub
-        tm.Start()
     End Sub
 
     ' Add Item on the active task: picks each listed item by its description through the Description filter box.

@@ -139,6 +139,27 @@ Public Module Ui
         ProjectMonitoringFinal.Globals.DATE_NEEDED_DAYS = 7
     End Sub
 
+    ''' <summary>What the last WhenShown action threw (a failed assertion), or Nothing.</summary>
+    Public DialogError As Exception
+
+    ''' <summary>Acts on the modal form of type T once it shows (on the UI thread), then closes it.</summary>
+    Public Sub WhenShown(Of T As Form)(act As Action(Of T))
+        DialogError = Nothing
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                If f Is Nothing Then Return
+                                tm.Dispose()
+                                Try
+                                    act(f)
+                                Catch ex As Exception
+                                    DialogError = ex
+                                End Try
+                                If f.Visible Then f.Close()
+                            End Sub
+        tm.Start()
+    End Sub
+
     Public Sub Pump()
         AppFixture.Pump()
     End Sub

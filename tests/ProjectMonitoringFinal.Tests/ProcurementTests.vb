@@ -6,7 +6,6 @@ Public Class ProcurementTests
     Private Shared ReadOnly Project As New Guid("E1300000-0000-0000-0000-000000000001")
     Private Shared ReadOnly Reyes As New Guid("B5000000-0000-0000-0000-000000000001")
     Private Shared seeded As Boolean
-    Private Shared dialogError As Exception
 
     ' A contract of its own: two parent tasks with two subtasks each, materials on three subtasks, a subcon share on one.
     Public Sub New()
@@ -25,24 +24,6 @@ Public Class ProcurementTests
                 "(NEWID(), @p0, 'Materials', 'B3000000-0000-0000-0000-000000000003', 20, 320, 6400, 0, 'B2000000-0000-0000-0000-000000000001', 'E1300000-0000-0000-0000-000000000015'), " &
                 "(NEWID(), @p0, 'Materials', 'B3000000-0000-0000-0000-000000000001', 50, 250, 12500, 0, 'B2000000-0000-0000-0000-000000000002', 'E1300000-0000-0000-0000-000000000016')", Project)
         Execute("INSERT INTO tblProjectsDetailsSubCon (INDEXER, MASTER_ID, SUBCON_INDEXER, DELFLAG, TASK_REFERENCE, PERCENTAGE) VALUES (NEWID(), @p0, @p1, 0, 'E1300000-0000-0000-0000-000000000015', 0.3)", Project, Reyes)
-    End Sub
-
-    ' Acts on the modal form of type T once it shows; a failed assertion closes it and is kept in dialogError.
-    Private Shared Sub WhenShown(Of T As Form)(act As Action(Of T))
-        dialogError = Nothing
-        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                If f Is Nothing Then Return
-                                tm.Dispose()
-                                Try
-                                    act(f)
-                                Catch ex As Exception
-                                    dialogError = ex
-                                End Try
-                                If f.Visible Then f.Close()
-                            End Sub
-        tm.Start()
     End Sub
 
     Private Shared Function GridOf(tree As DevExpress.XtraTreeList.TreeList) As DataGridView
