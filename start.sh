@@ -10,4 +10,6 @@ mono stubs/SqlServer/bin/Release/net48/SqlServer.exe --port 14330 --db "$DB" \
 SERVER=$!
 trap 'kill $SERVER 2>/dev/null' EXIT
 until grep -q "listening on" /tmp/pm-sqlserver.log; do sleep 0.2; kill -0 $SERVER || { cat /tmp/pm-sqlserver.log; exit 1; }; done
+# Money (c2) formats follow the culture: without a LANG mono shows the invariant sign "¤".
+export LANG="${LANG:-en_US.UTF-8}"
 MONO_IOMAP=all mono 002_ProjectMonitoringFinal/src/bin/Release/net48/ProjectMonitoringFinal.exe

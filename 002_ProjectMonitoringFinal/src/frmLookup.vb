@@ -233,8 +233,9 @@ Public Class frmLookup
                         newRow("ITEMNAME_NUMBER") = irow("ITEMNAME_NUMBER")
                         newRow("DESCRIPTION") = irow("PURCHASE_DESCRIPTION")
 
-                        dataAdaptor = New SqlDataAdapter("select * from tblProjectsDetails WHERE MASTER_ID = @MASTER_ID", connection)
+                        dataAdaptor = New SqlDataAdapter("select * from tblProjectsDetails WHERE MASTER_ID = @MASTER_ID AND ITEM_INDEXER = @ITEM_INDEXER", connection)
                         dataAdaptor.SelectCommand.Parameters.AddWithValue("@MASTER_ID", PROJECT_INDEXER.ToString)
+                        dataAdaptor.SelectCommand.Parameters.AddWithValue("@ITEM_INDEXER", row("ITEM_INDEXER").ToString)
                         dataAdaptor.Fill(DS, "projdet")
                         Dim ptable As DataTable = DS.Tables("projdet")
                         If ptable.Rows.Count > 0 Then
@@ -247,7 +248,7 @@ Public Class frmLookup
                         ' 37.04.
                         dataAdaptor = New SqlDataAdapter("select misd.USED_QTY, ROUND(misd.USED_QTY * misd.UNITPRICE,2) AS TOTALAMOUNT " + _
                                       "  from tblMISDetails misd WHERE misd.DELFLAG = 0 AND misd.PRD_INDEXER=@PRD_INDEXER", connection)
-                        dataAdaptor.SelectCommand.Parameters.AddWithValue("@PRD_INDEXER", PROJECT_INDEXER.ToString)
+                        dataAdaptor.SelectCommand.Parameters.AddWithValue("@PRD_INDEXER", If(ptable.Rows.Count > 0, ptable.Rows(0)("INDEXER"), DBNull.Value))
                         dataAdaptor.Fill(DS, "mis")
 
                         Dim mistable As DataTable = DS.Tables("mis")

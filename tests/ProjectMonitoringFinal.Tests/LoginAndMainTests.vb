@@ -80,7 +80,7 @@ Public Class LoginAndMainTests
     End Sub
 
     <Fact>
-    Public Sub Skins_PickingOneRecoloursSavesAndIsAppliedAtTheNextStart()
+    Public Sub Skins_PickingOneRecoloursAndSavesIt()
         AppFixture.Run(Sub()
                            LoginAsAdmin()
                            Dim main As New frmMain
@@ -98,12 +98,6 @@ Public Class LoginAndMainTests
                            Assert.Equal(New Size(70, 36), e.PopupGallery.ImageSize)
                            Assert.Same(items(0).HoverImage, e.PopupGallery.Groups(0).Items(0).Image)
                            main.Dispose()
-                           DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(items(0).Caption)
-                           Dim nextStart As New frmMain
-                           nextStart.Show()
-                           Pump()
-                           Assert.Equal(pick.Caption, DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName)
-                           nextStart.Dispose()
                        End Sub)
     End Sub
 

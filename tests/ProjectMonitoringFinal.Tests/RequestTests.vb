@@ -216,6 +216,36 @@ Public Class RequestTests
     End Sub
 
     <Fact>
+    Public Sub AddItem_TakesEachPicksOwnBudgetLineAndItsActual()
+        Execute("INSERT INTO tblMISDetails (PRD_INDEXER, ITEM_INDEXER, USED_QTY, UNITPRICE) VALUES ('C2000000-0000-0000-0000-000000000002', @p0, 5, 320)", Rebar)
+        Try
+            AppFixture.Run(Sub()
+                               Dim f = Open(Of frmRequest)()
+                               f.txtProject.EditValue = SampleProjectId
+                               f.cboTasks.EditValue = Footings
+                               WithLookup(Sub() Click(f.lnkAddItem), Sub(l)
+                                                                         For Each code In {"CEM-001", "RSB-012", "SND-001"}
+                                                                             l.txtItemCode.Text = code
+                                                                             l.cmdSelect.PerformClick()
+                                                                         Next
+                                                                     End Sub)
+                               Dim line = Function(item As Guid) f.BandedGridView1.GetDataRow(RowOf(f.gridMaterial, "ITEM_INDEXER", item))
+                               Assert.Equal({100D, 250D, 0D}, {line(Cement)("BUDGET"), line(Cement)("BUNITPRICE"), line(Cement)("ACTUAL")})
+                               Assert.Equal({200D, 320D, 5D}, {line(Rebar)("BUDGET"), line(Rebar)("BUNITPRICE"), line(Rebar)("ACTUAL")})
+                               Assert.Equal({DBNull.Value, DBNull.Value, 0D}, {line(Sand)("BUDGET"), line(Sand)("BUNITPRICE"), line(Sand)("ACTUAL")})
+                               f.txtRequestTo.Text = "Main Warehouse"
+                               Assert.Equal({"Successfully updated"}, AppFixture.MessagesOf(Sub() f.cmdSave.PerformClick()))
+                               Dim saved = AppFixture.Query("SELECT d.ITEM_INDEXER, d.BUDGET, d.ESTIMATEDCOST FROM tblRequestsDetails d JOIN tblRequestsMaster m ON m.INDEXER = d.MASTER_ID WHERE m.TRANSNO = @p0", f.txtTransNo.Text).Rows.Cast(Of DataRow).ToDictionary(Function(r) CType(r(0), Guid))
+                               Assert.Equal({100D, 250D}, {saved(Cement)("BUDGET"), saved(Cement)("ESTIMATEDCOST")})
+                               Assert.Equal({200D, 320D}, {saved(Rebar)("BUDGET"), saved(Rebar)("ESTIMATEDCOST")})
+                               f.Close()
+                           End Sub)
+        Finally
+            Execute("DELETE FROM tblMISDetails")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Print_ShowsTheRequestsHeaderAndLinesInTheViewer()
         Dim id = NewRequest("P3-0001")
         AppFixture.Run(Sub()
@@ -306,6 +336,14 @@ Public Class RequestTests
                            Assert.Equal({10D, 250D, 2500D}, {lines(0)("REQUEST"), lines(0)("ESTIMATEDCOST"), lines(0)("ESTIMATEDAMOUNT")})
                            Assert.Equal({3D, 3100D, 9300D, 10D}, {lines(1)("REQUEST"), lines(1)("ESTIMATEDCOST"), lines(1)("ESTIMATEDAMOUNT"), lines(1)("CONVERSION")})
                            Assert.Equal({"Column ties", "lot"}, {lines(1)("PURPOSE"), lines(1)("UNITNAME")})
+                           Dim view = OpenFromList(Of frmRequestView)(list, id, list.cmdDetails)
+                           view.cmdPrint.PerformClick()
+                           Pump()
+                           Dim rpt = Application.OpenForms.OfType(Of frmrptProjectRequest).Last
+                           Dim printed = rpt.CrystalReportViewer1.Controls.OfType(Of DataGridView).Single.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, DataRowView)("UNITMEASURE"))
+                           Assert.Equal({"bag", "lot"}, printed)
+                           rpt.Close()
+                           view.Close()
 
                            AppFixture.Answers.Enqueue(DialogResult.No)
                            Assert.Equal({"Are you sure you want to delete?"}, AppFixture.MessagesOf(Sub() f.cmdDelete.PerformClick()))
