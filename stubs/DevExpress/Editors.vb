@@ -205,27 +205,35 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ' A text box that takes a typed date (empty for no date) when the user leaves it or presses Enter.
     Public Class DateEdit
         Inherits BaseEdit
-        Private Picker As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .ShowCheckBox = True, .Checked = False}
+        Private Box As New TextBox
         Public Sub New()
-            Host(New RepositoryItemDateEdit, Picker)
-            AddHandler Picker.ValueChanged, Sub() SetUserValue(If(Picker.Checked, CType(Picker.Value.Date, Object), Nothing))
+            Host(New RepositoryItemDateEdit, Box)
+            AddHandler Box.Leave, Sub() TakeText()
+            AddHandler Box.KeyDown, Sub(s, e) If e.KeyCode = Keys.Enter Then TakeText()
         End Sub
         Public Shadows ReadOnly Property Properties As RepositoryItemDateEdit
             Get
                 Return mProps
             End Get
         End Property
-        Protected Overrides Sub Display()
-            If IsDate(mValue) Then
-                Picker.Value = CDate(mValue) : Picker.Checked = True
-            Else
-                Picker.Checked = False
+        ' Text that is no date gives the value back.
+        Private Sub TakeText()
+            If Box.Text.Trim = "" Then
+                SetUserValue(Nothing)
+            ElseIf IsDate(Box.Text) Then
+                SetUserValue(CDate(Box.Text).Date)
             End If
+            ShowValue()
+        End Sub
+        Protected Overrides Sub Display()
+            Box.Text = Text
         End Sub
         Protected Overrides Sub ApplyProperties()
-            Picker.Enabled = Not Properties.ReadOnly
+            Box.ReadOnly = Properties.ReadOnly
+            MyBase.ApplyProperties()
         End Sub
         Public Overrides Property Text As String
             Get
@@ -341,11 +349,13 @@ Namespace DevExpress.XtraEditors
                 If (e.State And DrawItemState.ComboBoxEdit) <> 0 OrElse Not Box.DroppedDown OrElse Properties.Columns.Count = 0 Then
                     TextRenderer.DrawText(e.Graphics, it.ToString, e.Font, e.Bounds, e.ForeColor, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter)
                 Else
+                    ' Column widths are shares of the drop-down's width.
+                    Dim total = Math.Max(1, Properties.Columns.Where(Function(c) c.Visible).Sum(Function(c) c.Width))
                     For Each c In Properties.Columns
                         If Not c.Visible Then Continue For
-                        Dim r As New Rectangle(x, e.Bounds.Y, c.Width, e.Bounds.Height)
+                        Dim r As New Rectangle(x, e.Bounds.Y, c.Width * e.Bounds.Width \ total, e.Bounds.Height)
                         TextRenderer.DrawText(e.Graphics, c.FormatInfo.Format(FieldValue(it.Item, c.FieldName)), e.Font, r, e.ForeColor, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
-                        x += c.Width
+                        x += r.Width
                     Next
                 End If
             End If

@@ -38,6 +38,8 @@ Namespace DevExpress.XtraGrid
             AddHandler NewRowBar.Click, Sub() View?.AddNewRow()
             AddHandler BandBar.Paint, Sub(s, e) View?.PaintBands(e.Graphics)
             AddHandler Footer.Paint, Sub(s, e) View?.PaintFooter(e.Graphics)
+            ' A row the code changes repaints the grid: the totals follow.
+            AddHandler Grid.Paint, Sub() Footer.Invalidate()
             AddHandler Grid.Scroll, Sub() Redraw()
             AddHandler Grid.ColumnWidthChanged, Sub() Redraw()
             AddHandler Grid.RowsAdded, Sub() Redraw()
@@ -526,7 +528,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             If l Is Nothing OrElse h < 0 OrElse h >= l.Count Then Return
             Try
                 TryCast(l(h), DataRowView)?.EndEdit()
-                SyncRows()
+                ' Called from CellValueChanged while the grid moves to the next cell: rebind after that move.
+                If GridControl.IsHandleCreated Then GridControl.BeginInvoke(New MethodInvoker(AddressOf SyncRows)) Else SyncRows()
                 If Grid.Rows.Count > h Then Grid.Rows(h).ErrorText = ""
             Catch ex As Exception
                 If Grid.Rows.Count > h Then Grid.Rows(h).ErrorText = ex.Message
@@ -540,10 +543,11 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Sub SyncRows()
             Dim l = List
             If l Is Nothing OrElse Grid.Rows.Count = l.Count OrElse Grid.DataSource Is Nothing Then Return
-            Dim f = mFocused
+            Dim f = mFocused, col = Grid.CurrentCellAddress.X
             mBuilding = True
             Try
                 CType(GridControl.BindingContext(Grid.DataSource), CurrencyManager).Refresh()
+                If col >= 0 AndAlso f >= 0 AndAlso f < Grid.Rows.Count Then Grid.CurrentCell = Grid(col, f)
             Finally
                 mBuilding = False
             End Try
@@ -565,6 +569,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             mFocused = List.Count - 1
             RaiseEvent InitNewRow(Me, New InitNewRowEventArgs(mFocused))
             ShowFocused()
+            ' The keyboard goes to the new row's first editable cell.
+            Dim first = Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible AndAlso Not c.ReadOnly).OrderBy(Function(c) c.DisplayIndex).FirstOrDefault
+            If first IsNot Nothing AndAlso mFocused < Grid.Rows.Count Then Grid.CurrentCell = Grid(first.Index, mFocused)
+            Grid.Focus()
             GridControl.Redraw()
         End Sub
 

@@ -89,6 +89,13 @@ Namespace DevExpress.XtraTreeList
                                                e.Cancel = c.Cancel
                                            End Sub
             AddHandler grid.CurrentCellDirtyStateChanged, Sub() If TypeOf grid.CurrentCell Is DataGridViewCheckBoxCell AndAlso grid.IsCurrentCellDirty Then grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            ' Mono's check box cell ticks itself even when ShowingEditor cancels the edit: show the value again.
+            AddHandler grid.CellContentClick, Sub(s, e)
+                                                  Dim cell = If(e.RowIndex < 0, Nothing, TryCast(grid(e.ColumnIndex, e.RowIndex), IDataGridViewEditingCell))
+                                                  If cell Is Nothing OrElse grid.IsCurrentCellInEditMode Then Return
+                                                  cell.EditingCellValueChanged = False
+                                                  grid.InvalidateCell(e.ColumnIndex, e.RowIndex)
+                                              End Sub
             AddHandler grid.CellValueChanged, AddressOf CellChanged
             AddHandler grid.DataError, Sub(s, e) e.ThrowException = False
             AddHandler grid.CellPainting, AddressOf CellPainting

@@ -322,6 +322,30 @@ Public Class BoqTests
     End Sub
 
     <Fact>
+    Public Sub NewEquipmentLine_TabFromTheTypedQuantityMovesOn_TheLineIsSaved()
+        Dim c = NewContract("T18 Tab")
+        Dim f As frmJobDetails = Nothing
+        AppFixture.Run(Sub()
+                           f = Boq(c("T18 Tab"))
+                           SelectTask(f, "Footings")
+                           NewRow(f.gridEquipment)
+                           Dim h = f.viewEquipment.FocusedRowHandle
+                           Edit(f.gridEquipment, h, "ITEM_INDEXER", "Concrete mixer")
+                           Dim g = f.gridEquipment.Controls.OfType(Of DataGridView).Single
+                           g.CurrentCell = g.Rows(h).Cells.Cast(Of DataGridViewCell).Single(Function(x) CType(x.OwningColumn.Tag, GridColumn).FieldName = "QUANTITY")
+                           Assert.True(g.BeginEdit(True))
+                           g.EditingControl.Text = "2"
+                           g.GetType.GetMethod("ProcessDialogKey", Flags).Invoke(g, {Keys.Tab})
+                           Pump()
+                           Assert.Equal("UNITPRICE", CType(g.CurrentCell.OwningColumn.Tag, GridColumn).FieldName)
+                           Assert.Equal(h, g.CurrentCell.RowIndex)
+                       End Sub)
+        Assert.Equal({"Successfully saved"}, AppFixture.MessagesOf(Sub() f.cmdSave.PerformClick()))
+        Assert.Equal(2D, CDec(Scalar("SELECT QUANTITY FROM tblProjectsDetailsEquipments WHERE MASTER_ID = @p0 AND ITEM_INDEXER = @p1", c("T18 Tab"), Mixer)))
+        AppFixture.Run(Sub() f.Close())
+    End Sub
+
+    <Fact>
     Public Sub Save_StoresAddedChangedAndRemovedLines_ALoadShowsThem()
         Dim c = NewContract("T12 Save")
         Dim f As frmJobDetails = Nothing
