@@ -10,7 +10,7 @@ Public Class RestartTests
     Private Shared ReadOnly Flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
 
     ' Runs in the program's domain: acts on its forms on their thread and reports through SetData.
-    Private Shared Sub Step_()
+    Private Shared Sub ActOnForms()
         Dim forms = Application.OpenForms.Cast(Of Form).ToList
         Dim login = forms.OfType(Of frmLogin).FirstOrDefault(Function(f) f.Visible)
         Dim main = forms.OfType(Of frmMain).FirstOrDefault(Function(f) f.Visible)
@@ -47,7 +47,7 @@ Public Class RestartTests
             Dim until = Date.Now.AddSeconds(60)
             Do While t.IsAlive AndAlso Date.Now < until
                 Thread.Sleep(500)
-                domain.DoCallBack(AddressOf Step_)
+                domain.DoCallBack(AddressOf ActOnForms)
             Loop
             Assert.True(t.Join(10000), "the program did not end")
             Return CStr(domain.GetData("skin"))
