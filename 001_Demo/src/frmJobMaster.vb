@@ -165,7 +165,8 @@ Public Class frmJobMaster
         Try
             conn.Open()
             Dim da As New SqlClient.SqlDataAdapter("SELECT * FROM tblProjectTasks WHERE MASTER_ID = 'D5392ED5-A4C5-4AA4-B06C-A0D685E0552B' ORDER BY SEQNO", conn)
-            ' Fill adds to the existing bound table, so rows already in it stay.
+            ' Fill adds to the existing bound table, so the rows already in it are cleared first.
+            If dsMaster.Tables.Contains("tasks") Then dsMaster.Tables("tasks").Clear()
             da.Fill(dsMaster, "tasks")
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
