@@ -454,12 +454,14 @@ Module Globals
                     cmd.CommandText = "UPDATE tblAssetTransMaster SET PRINTED=1 WHERE INDEXER=@INDEXER"
                     cmd.ExecuteNonQuery()
             End Select
+            success = True
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
         Finally
             cn.Close()
         End Try
+        Return success
     End Function
 
     ''' <summary>
