@@ -88,12 +88,13 @@ Partial Public Class frmJobDetails
     End Sub
 
     Private Sub lnkAddRawItem_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkAddRawItem.LinkClicked
+        If UltraGanttView1.ActiveTask Is Nothing Then Exit Sub
         ' The lookup mode is set before the dialog is created and shown.
         currLookup = LookupType.PROJECTADDRawItem
         Dim l As New frmLookup
         l.tblInfo = PROJECT_MATERIALS.sprLoadProjectMaterialsSection
-        ' A task must be active in the Gantt view. With none, ActiveTask is Nothing and this line
-        ' throws.
+        ' A task must be active in the Gantt view. With none, the handler returns above without
+        ' showing the lookup.
         l.oCurrentTask = UltraGanttView1.ActiveTask.Id
         ' ShowDialog blocks until the lookup closes, so the total below is always recomputed
         ' afterwards, even when no item was added.
