@@ -52,7 +52,6 @@ Public Class frmJobTaskLookup
     Private Sub cmdSave_Click(sender As System.Object, e As System.EventArgs) Handles cmdSelect.Click
         Dim cn As New SqlConnection(My.Settings.DBCONN)
         Dim cm As New SqlCommand
-        Dim dtChanges As DataTable
         Dim dt As DataTable = TreeList1.DataSource
         Try
             cn.Open()
@@ -64,20 +63,18 @@ Public Class frmJobTaskLookup
             cm.ExecuteNonQuery()
 
             If Not IsNothing(dt) Then
-                ' Only rows edited since the fill are saved; with no edits this is Nothing and
-                ' nothing is inserted.
-                dtChanges = dt.GetChanges(DataRowState.Modified)
-                If Not IsNothing(dtChanges) Then
-                    For Each row As DataRow In dtChanges.Rows
-                        ' Clearing stops the @USER and @TASK parameters from being added twice.
-                        cm.Parameters.Clear()
-                        cm.CommandText = "INSERT INTO tblProjectItemProcurementItems (INDEXER,USER_INDEXER,TASK_INDEXER) " & _
-                                        "VALUES(NEWID(),@USER,@TASK)"
-                        cm.Parameters.AddWithValue("@USER", CURRENT_USER)
-                        cm.Parameters.AddWithValue("@TASK", row("INDEXER"))
-                        cm.ExecuteNonQuery()
-                    Next
-                End If
+                ' Every ticked row is saved, whether it was ticked at load or since; unticked
+                ' rows are skipped.
+                For Each row As DataRow In dt.Rows
+                    If IsDBNull(row("SELECTED")) OrElse Not CBool(row("SELECTED")) Then Continue For
+                    ' Clearing stops the @USER and @TASK parameters from being added twice.
+                    cm.Parameters.Clear()
+                    cm.CommandText = "INSERT INTO tblProjectItemProcurementItems (INDEXER,USER_INDEXER,TASK_INDEXER) " & _
+                                    "VALUES(NEWID(),@USER,@TASK)"
+                    cm.Parameters.AddWithValue("@USER", CURRENT_USER)
+                    cm.Parameters.AddWithValue("@TASK", row("INDEXER"))
+                    cm.ExecuteNonQuery()
+                Next
             End If
             ' The form stays open when any step fails.
             Me.Close()
