@@ -39,12 +39,16 @@ Public Class frmMain
     ''' </summary>
     Private Function GetSkinImage(ByVal button As SimpleButton, ByVal width As Integer, ByVal height As Integer, ByVal indent As Integer) As Bitmap
         Dim bg As New Bitmap(width, height)
-        Dim e As New DevExpress.Utils.Drawing.StyleObjectInfoArgs(New DevExpress.Utils.Drawing.GraphicsCache(Graphics.FromImage(bg)))
-        e.Bounds = New Rectangle(0, 0, width, height)
-        button.LookAndFeel.Painter.GroupPanel.DrawObject(e)
-        button.LookAndFeel.Painter.Border.DrawObject(e)
-        e.Bounds = New Rectangle(indent, indent, width - indent * 2, height - indent * 2)
-        button.LookAndFeel.Painter.Button.DrawObject(e)
+        Using g As Graphics = Graphics.FromImage(bg)
+            Using cache As New DevExpress.Utils.Drawing.GraphicsCache(g)
+                Dim e As New DevExpress.Utils.Drawing.StyleObjectInfoArgs(cache)
+                e.Bounds = New Rectangle(0, 0, width, height)
+                button.LookAndFeel.Painter.GroupPanel.DrawObject(e)
+                button.LookAndFeel.Painter.Border.DrawObject(e)
+                e.Bounds = New Rectangle(indent, indent, width - indent * 2, height - indent * 2)
+                button.LookAndFeel.Painter.Button.DrawObject(e)
+            End Using
+        End Using
         Return bg
     End Function
 

@@ -152,9 +152,13 @@ End Namespace
 
 Namespace DevExpress.Utils.Drawing
     Public Class GraphicsCache
+        Implements IDisposable
         Public ReadOnly Property Graphics As Graphics
         Public Sub New(g As Graphics)
             Graphics = g
+        End Sub
+        ' The cache keeps no pens or brushes of its own; the Graphics stays the caller's.
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
