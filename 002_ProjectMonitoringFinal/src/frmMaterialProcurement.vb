@@ -66,7 +66,12 @@ Public Class frmMaterialProcurement
         oRpt.SetParameterValue("TO", txtTo.Text)
         oRpt.SetParameterValue("PROJECTNAME", cboProject.Text)
 
+        Dim oOldRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
         CrystalReportViewer1.ReportSource = oRpt
+        If oOldRpt IsNot Nothing Then
+            oOldRpt.Close()
+            oOldRpt.Dispose()
+        End If
 
     End Sub
 

@@ -19,6 +19,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
     ' (those starting with @ go to the procedure, the others are only shown) and the HeaderFields
     ' shown once above the rows; every other column is a row column.
     Public Class ReportDocument
+        Inherits System.ComponentModel.Component
         Public Title As String
         Public ParameterNames As String() = {}
         Public HeaderFields As String() = {}
@@ -28,6 +29,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Public Sub SetParameterValue(name As String, value As Object)
             If Not ParameterNames.Contains(name, StringComparer.OrdinalIgnoreCase) Then Throw New ArgumentException("Invalid parameter field name: " & name)
             Values(name) = value
+        End Sub
+
+        ' The report holds no open engine job here; closing lets its parameter values go.
+        Public Sub Close()
+            Values.Clear()
         End Sub
     End Class
 
