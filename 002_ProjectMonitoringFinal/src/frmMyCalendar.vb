@@ -59,10 +59,15 @@ Public Class frmMyCalendar
 
     Private Sub SchedulerControl1_VisibleIntervalChanged(sender As Object, e As EventArgs) Handles SchedulerControl1.VisibleIntervalChanged
         ' ClearBeforeFill is set in the designer, so every change of visible range empties the
-        ' table and reloads only the navigator's selected dates. Edits not yet saved are dropped.
+        ' table and reloads only the navigator's selected dates. The reload is skipped while there
+        ' are edits not yet saved, so they are kept.
         ' The dates are passed as text in the current culture's format.
-        Me.TblMyCalendarTableAdapter.Fill(Me.MYCALENDAR_DATA.tblMyCalendar, CStr(Me.DateNavigator1.SelectionStart), CStr(Me.DateNavigator1.SelectionEnd))
+        If Me.MYCALENDAR_DATA.tblMyCalendar.GetChanges() Is Nothing Then
+            Me.TblMyCalendarTableAdapter.Fill(Me.MYCALENDAR_DATA.tblMyCalendar, CStr(Me.DateNavigator1.SelectionStart), CStr(Me.DateNavigator1.SelectionEnd))
+        End If
+        RemoveHandler Me.TblMyCalendarTableAdapter.Adapter.RowUpdated, AddressOf sched_RowUpdated
         AddHandler Me.TblMyCalendarTableAdapter.Adapter.RowUpdated, AddressOf sched_RowUpdated
+        RemoveHandler Me.MYCALENDAR_DATA.tblMyCalendar.TableNewRow, AddressOf tblCal_TableNewRow
         AddHandler Me.MYCALENDAR_DATA.tblMyCalendar.TableNewRow, AddressOf tblCal_TableNewRow
 
     End Sub
