@@ -3,6 +3,7 @@ Imports System.Data.SqlClient
 Public Class frmPercentagePerTask
 
     Private tblTasks As DataTable
+    Private oLoadedSubcon As Object
 
     Private Sub frmPercentagePerTask_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.TblVendorsTableAdapter.Fill(Me.SUBCONTRACTORS.tblVendors)
@@ -35,6 +36,7 @@ Public Class frmPercentagePerTask
             oDA.Fill(oDS, "tasks")
 
             tblTasks = oDS.Tables("tasks")
+            oLoadedSubcon = cboSubcontractors.EditValue
             TreeList1.DataSource = tblTasks.DefaultView
 
             TreeList1.ExpandAll()
@@ -77,9 +79,9 @@ Public Class frmPercentagePerTask
                     ' before they are added again.
                     myCmd.Parameters.Clear()
                     myCmd.Parameters.AddWithValue("@TASK_INDEXER", r("INDEXER"))
-                    ' The subcontractor is read from the combo at save time, not the one used when
-                    ' the tasks were loaded.
-                    myCmd.Parameters.AddWithValue("@SUBCON_INDEXER", cboSubcontractors.EditValue)
+                    ' The subcontractor is the one used when the tasks were loaded, not the one
+                    ' in the combo at save time.
+                    myCmd.Parameters.AddWithValue("@SUBCON_INDEXER", oLoadedSubcon)
                     myCmd.Parameters.AddWithValue("@PERCENTAGE", r("TaskPercentage"))
                     myCmd.ExecuteNonQuery()
                 Next r
