@@ -26,10 +26,9 @@ Partial Public Class frmProject
                 oCmd.Connection = oCon
                 oCmd.Transaction = oTrans
 
-                ' The row is found by contract name, not by sIndexer, and only the first match is
-                ' used.
-                oDA = New SqlDataAdapter("select * from tblProjectsMaster where CONTRACTNAME = @CONTRACTNAME", oCon)
-                oDA.SelectCommand.Parameters.AddWithValue("@CONTRACTNAME", txtContractName.Text)
+                ' The row is found by its key, sIndexer.
+                oDA = New SqlDataAdapter("select * from tblProjectsMaster where INDEXER = @INDEXER", oCon)
+                oDA.SelectCommand.Parameters.AddWithValue("@INDEXER", sIndexer)
 
                 ' The adapter must run inside oTrans. SqlClient throws if a command on this
                 ' connection lacks the pending transaction.

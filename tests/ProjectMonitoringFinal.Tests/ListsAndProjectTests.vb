@@ -340,6 +340,7 @@ Public Class ListsAndProjectTests
                            f.Close()
 
                            ' A tool at the project's location stops the close.
+                           Dim twin = AddProject("T10 Tooled", "T10 Other Site")
                            Dim tooled = AddProject("T10 Tooled", "T10 Tool Yard")
                            Dim tool = Guid.NewGuid
                            Execute("INSERT INTO tblItems (INDEXER, ITEMNAME_NUMBER, ITEM_TYPE, ACTIVE) VALUES (@p0, 'T10-DRILL', 'Power Tools', 0)", tool)
@@ -349,16 +350,15 @@ Public Class ListsAndProjectTests
                                         AppFixture.MessagesOf(Sub() f.cmdCloseProject.PerformClick()))
                            Assert.False(CBool(Scalar("SELECT FINISHED FROM tblProjectsMaster WHERE INDEXER = @p0", tooled)))
 
-                           ' Delete finds the project by its contract name, asks, then flags it.
+                           ' Delete finds the loaded project by its key, not by the edited name or an older project of that name, asks, then flags it.
                            AppFixture.Answers.Enqueue(DialogResult.No)
                            Assert.Equal({"Are you sure you want to delete?"}, AppFixture.MessagesOf(Sub() f.cmdDelete.PerformClick()))
-                           f.txtContractName.Text = "T10 No Such Project"
-                           Assert.Equal({"Are you sure you want to delete?", "Project already deleted. Please try again"}, AppFixture.MessagesOf(Sub() f.cmdDelete.PerformClick()))
-                           f.txtContractName.Text = "T10 Tooled"
                            Assert.True(CBool(Scalar("SELECT ACTIVE FROM tblProjectsMaster WHERE INDEXER = @p0", tooled)))
+                           f.txtContractName.Text = "T10 No Such Project"
                            Assert.Equal({"Are you sure you want to delete?", "Successfully deleted"}, AppFixture.MessagesOf(Sub() f.cmdDelete.PerformClick()))
                            Dim row = AppFixture.Query("SELECT ACTIVE, DELFLAG FROM tblProjectsMaster WHERE INDEXER = @p0", tooled).Rows(0)
                            Assert.Equal({False, True}, {CBool(row(0)), CBool(row(1))})
+                           Assert.True(CBool(Scalar("SELECT ACTIVE FROM tblProjectsMaster WHERE INDEXER = @p0", twin)))
                            Assert.Equal("", f.txtContractName.Text)
                            Assert.Equal("", Key(f))
                            f.Close()
