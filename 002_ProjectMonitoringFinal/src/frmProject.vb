@@ -56,12 +56,12 @@ Partial Public Class frmProject
         Dim sSQL As String = ""
         Dim tempTable As DataTable
         Try
-            myConn.Open()
             ' Both handlers are detached while fields fill, so the duration handler cannot fire
             ' before the start date and days run belong to this project. They are reattached after
             ' Finally, which means this happens even when the load fails.
             RemoveHandler txtStartDate.EditValueChanged, AddressOf txtStartDate_EditValueChanged
             RemoveHandler txtNoOfDays.EditValueChanged, AddressOf txtNoOfDays_EditValueChanged
+            myConn.Open()
             mySadapter = New SqlDataAdapter("select * from tblProjectsMaster where INDEXER = @INDEXER", myConn)
             ' A Nothing key is sent as an empty string, so the parameter always carries a value.
             mySadapter.SelectCommand.Parameters.AddWithValue("@INDEXER", If(sIndexer, ""))
@@ -134,10 +134,11 @@ Partial Public Class frmProject
         AddHandler txtStartDate.EditValueChanged, AddressOf txtStartDate_EditValueChanged
         AddHandler txtNoOfDays.EditValueChanged, AddressOf txtNoOfDays_EditValueChanged
         ' This recomputes once, because the detached events did not run during the load. The
-        ' completion share is only set by the duration handler.
+        ' completion share is set by calling the duration handler directly.
         If IsDate(txtStartDate.EditValue) Then
             txtEndDate.EditValue = DateAdd(DateInterval.Day, txtNoOfDays.EditValue, CDate(txtStartDate.EditValue))
             txtDaysRun.EditValue = DateDiff(DateInterval.Day, CDate(txtStartDate.EditValue), Today.Date)
+            txtNoOfDays_EditValueChanged(txtNoOfDays, EventArgs.Empty)
         End If
     End Sub
 
