@@ -57,13 +57,18 @@ Public Class frmProjectArea
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim oCon As New SqlConnection(My.Settings.DBCONN)
         Dim oCmd As New SqlCommand
+        Dim oTrans As SqlTransaction = Nothing
 
         Try
-            ' No transaction wraps the statements, so each one commits as it runs. On an error,
+            ' One transaction wraps the statements, so none commits unless all succeed. On an error,
             ' tbl keeps every change pending.
             oCon.Open()
             oCmd.Connection = oCon
+            oTrans = oCon.BeginTransaction()
+            oCmd.Transaction = oTrans
 
+            GridView1.CloseEditor()
+            GridView1.UpdateCurrentRow()
             ' GetChanges returns Nothing when no row has that state.
             Dim oAdded As DataTable = tbl.GetChanges(DataRowState.Added)
             ' new added
@@ -107,10 +112,14 @@ Public Class frmProjectArea
 
             ' This runs only after every statement has succeeded. Without it, the next save would
             ' repeat the same inserts, updates and deletes.
+            oTrans.Commit()
             tbl.AcceptChanges()
             MsgBox("Successfully saved", MsgBoxStyle.Information)
 
         Catch ex As Exception
+            If Not IsNothing(oTrans) AndAlso Not IsNothing(oTrans.Connection) Then
+                oTrans.Rollback()
+            End If
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
         Finally
             oCon.Close()

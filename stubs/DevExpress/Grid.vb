@@ -535,8 +535,12 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If Grid.Rows.Count > h Then Grid.Rows(h).ErrorText = ex.Message
             End Try
         End Sub
-        Friend Sub CommitRow()
+        ' Posts the value in the open cell editor to the row.
+        Public Sub CloseEditor()
             If Grid.IsCurrentCellInEditMode Then Grid.EndEdit()
+        End Sub
+        Friend Sub CommitRow()
+            CloseEditor()
             UpdateCurrentRow()
         End Sub
         ' Mono's grid can show a committed new row twice: rebind when the row counts differ.
