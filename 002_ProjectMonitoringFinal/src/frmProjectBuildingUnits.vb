@@ -52,10 +52,13 @@ Public Class frmProjectBuildingUnits
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim con As New SqlConnection(My.Settings.DBCONN)
         Dim cmd As New SqlCommand
+        Dim trans As SqlTransaction = Nothing
         Try
             con.Open()
+            trans = con.BeginTransaction()
 
             cmd.Connection = con
+            cmd.Transaction = trans
 
             ' A row added and then edited is still Added, so it is inserted once with its latest
             ' values. A row added and then deleted before saving leaves the table and is never
@@ -115,12 +118,14 @@ Public Class frmProjectBuildingUnits
             End If
 
             ' This runs only after all three passes succeed, so the next save does not resend the
-            ' same rows. If any statement fails, every pending row stays marked, including rows
-            ' already written.
+            ' same rows. If any statement fails, the transaction is rolled back and every pending
+            ' row stays marked.
+            trans.Commit()
             tbl.AcceptChanges() ' IMPORTANT
             MsgBox("Successfully saved", MsgBoxStyle.Information)
 
         Catch ex As Exception
+            If Not IsNothing(trans) AndAlso Not IsNothing(trans.Connection) Then trans.Rollback()
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
 
         Finally
