@@ -55,6 +55,7 @@ Public Class frmProjectFloors
         Try
             cn.Open()
             cmd.Connection = cn
+            cmd.Transaction = cn.BeginTransaction()
             ' GetChanges returns Nothing when no row is in that state, hence the checks.
             Dim dtAdded As DataTable = tbl.GetChanges(DataRowState.Added)
             If Not IsNothing(dtAdded) Then
@@ -97,9 +98,11 @@ Public Class frmProjectFloors
             End If
             ' Clears row states so the next Save does not resend these rows. It is skipped if any
             ' command throws.
+            cmd.Transaction.Commit()
             tbl.AcceptChanges()
             MsgBox("Successfully saved", MsgBoxStyle.Information)
         Catch ex As Exception
+            If cmd.Transaction IsNot Nothing AndAlso cmd.Transaction.Connection IsNot Nothing Then cmd.Transaction.Rollback()
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
         Finally
             cn.Close()
