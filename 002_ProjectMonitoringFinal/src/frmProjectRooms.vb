@@ -53,10 +53,13 @@ Public Class frmProjectRooms
         Dim cn As SqlConnection = New SqlConnection(My.Settings.DBCONN)
         Dim cmd As SqlCommand
         cmd = New SqlCommand
+        Dim trans As SqlTransaction = Nothing
 
         Try
             cn.Open()
             cmd.Connection = cn
+            trans = cn.BeginTransaction()
+            cmd.Transaction = trans
             ' GetChanges returns Nothing when no row is in the requested state, so each pass
             ' checks for Nothing first.
             Dim newTable As DataTable = tbl.GetChanges(DataRowState.Added)
@@ -98,11 +101,18 @@ Public Class frmProjectRooms
                 Next
             End If
             ' This runs only after every insert, update and delete succeeded. If any statement
-            ' fails, all rows stay pending, including those already written, and the next save
+            ' fails, the transaction is rolled back and all rows stay pending, so the next save
             ' sends them again.
+            trans.Commit()
             tbl.AcceptChanges()
             MsgBox("Successfully saved", MsgBoxStyle.Information)
         Catch ex As Exception
+            If Not IsNothing(trans) AndAlso Not IsNothing(trans.Connection) Then
+                Try
+                    trans.Rollback()
+                Catch
+                End Try
+            End If
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
         Finally
             cn.Close()
