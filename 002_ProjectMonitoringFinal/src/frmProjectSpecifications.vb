@@ -53,9 +53,12 @@ Public Class frmProjectSpecifications
         Dim del As DataTable
         Dim ist As DataTable
         Dim updCom As New SqlCommand
+        Dim trans As SqlTransaction = Nothing
         Try
             conn.Open()
+            trans = conn.BeginTransaction()
             updCom.Connection = conn
+            updCom.Transaction = trans
 
             ' GetChanges returns Nothing when no rows are in that state, which is why each block
             ' is guarded.
@@ -102,11 +105,15 @@ Public Class frmProjectSpecifications
                 Next
             End If
 
-            ' This runs only after every command has succeeded. On any failure the table keeps all
-            ' its pending changes, including those already written.
+            ' This runs only after every command has succeeded. On any failure the writes are rolled
+            ' back and the table keeps all its pending changes.
+            trans.Commit()
             tbl.AcceptChanges()
             MsgBox("Successfully saved", MsgBoxStyle.Information)
         Catch ex As Exception
+            If Not IsNothing(trans) AndAlso Not IsNothing(trans.Connection) Then
+                trans.Rollback()
+            End If
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
         Finally
             conn.Close()
