@@ -60,7 +60,9 @@ Public Class frmProjectTeams
       Dim del As DataTable
 
       conn.Open()
+      Dim trans As SqlTransaction = conn.BeginTransaction()
       sqlComm_Master.Connection = conn
+      sqlComm_Master.Transaction = trans
 
       ' GetChanges returns Nothing when no row is in that state, so each block checks before
       ' looping.
@@ -104,8 +106,9 @@ Public Class frmProjectTeams
           sqlComm_Master.ExecuteNonQuery()
         Next Row
       End If
-      ' This runs only after every statement has succeeded. If any statement fails, the rows keep
-      ' their pending states for the next save.
+      trans.Commit()
+      ' This runs only after every statement has succeeded. If any statement fails, the uncommitted
+      ' work is rolled back when the connection closes and the rows keep their pending states for the next save.
       tbl.AcceptChanges()
       MsgBox("Successfully saved", MsgBoxStyle.Information)
     Catch ex As Exception
