@@ -60,6 +60,8 @@ Public Class frmProjectBuildingUnits
             cmd.Connection = con
             cmd.Transaction = trans
 
+            GridView1.CloseEditor()
+            GridView1.UpdateCurrentRow()
             ' A row added and then edited is still Added, so it is inserted once with its latest
             ' values. A row added and then deleted before saving leaves the table and is never
             ' sent.

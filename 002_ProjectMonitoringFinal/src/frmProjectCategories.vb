@@ -45,11 +45,16 @@ Public Class frmProjectCategories
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim oCon As New SqlConnection(My.Settings.DBCONN)
         Dim oCmd As New SqlCommand
+        Dim oTrans As SqlTransaction = Nothing
 
         Try
             oCon.Open()
             oCmd.Connection = oCon
+            oTrans = oCon.BeginTransaction()
+            oCmd.Transaction = oTrans
 
+            GridView1.CloseEditor()
+            GridView1.UpdateCurrentRow()
             Dim oAdded As DataTable = tbl.GetChanges(DataRowState.Added)
             If Not IsNothing(oAdded) Then
                 For Each oRow As DataRow In oAdded.Rows
@@ -83,10 +88,14 @@ Public Class frmProjectCategories
                 Next
             End If
 
+            oTrans.Commit()
             tbl.AcceptChanges()
             MsgBox("Successfully saved", MsgBoxStyle.Information)
 
         Catch ex As Exception
+            If Not IsNothing(oTrans) AndAlso Not IsNothing(oTrans.Connection) Then
+                oTrans.Rollback()
+            End If
             MsgBox(ex.ToString, MsgBoxStyle.Critical)
         Finally
             oCon.Close()

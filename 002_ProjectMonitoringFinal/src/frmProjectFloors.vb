@@ -56,6 +56,8 @@ Public Class frmProjectFloors
             cn.Open()
             cmd.Connection = cn
             cmd.Transaction = cn.BeginTransaction()
+            GridView1.CloseEditor()
+            GridView1.UpdateCurrentRow()
             ' GetChanges returns Nothing when no row is in that state, hence the checks.
             Dim dtAdded As DataTable = tbl.GetChanges(DataRowState.Added)
             If Not IsNothing(dtAdded) Then

@@ -60,6 +60,8 @@ Public Class frmProjectRooms
             cmd.Connection = cn
             trans = cn.BeginTransaction()
             cmd.Transaction = trans
+            GridView1.CloseEditor()
+            GridView1.UpdateCurrentRow()
             ' GetChanges returns Nothing when no row is in the requested state, so each pass
             ' checks for Nothing first.
             Dim newTable As DataTable = tbl.GetChanges(DataRowState.Added)

@@ -60,6 +60,8 @@ Public Class frmProjectSpecifications
             updCom.Connection = conn
             updCom.Transaction = trans
 
+            GridView1.CloseEditor()
+            GridView1.UpdateCurrentRow()
             ' GetChanges returns Nothing when no rows are in that state, which is why each block
             ' is guarded.
             ist = tbl.GetChanges(DataRowState.Added)

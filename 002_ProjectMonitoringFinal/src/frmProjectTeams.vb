@@ -64,6 +64,8 @@ Public Class frmProjectTeams
       sqlComm_Master.Connection = conn
       sqlComm_Master.Transaction = trans
 
+      GridView1.CloseEditor()
+      GridView1.UpdateCurrentRow()
       ' GetChanges returns Nothing when no row is in that state, so each block checks before
       ' looping.
       ins = Me.tbl.GetChanges(DataRowState.Added)
