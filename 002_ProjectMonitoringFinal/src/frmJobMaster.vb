@@ -670,9 +670,10 @@ Public Class frmJobMaster
             dt.Columns.Add("ID", GetType(Guid))
             Dim dtTarget As DataTable = dsMaster.Tables("tasks")
             Dim drTarget As DataRow
-            ' Rows are appended to the chart's table without clearing it. Because they never enter
-            ' tasksmain, Save does not send them.
+            ' Rows are appended to the chart's table without clearing it; a task already in it is
+            ' not added again. Because they never enter tasksmain, Save does not send them.
             For Each dr In dt.Rows
+                If dtTarget.Select("INDEXER='" & dr("INDEXER").ToString & "'").Length > 0 Then Continue For
                 drTarget = dtTarget.NewRow
                 drTarget("INDEXER") = dr("INDEXER")
                 drTarget("TaskCode") = dr("TaskCode")

@@ -369,6 +369,9 @@ Public Class PowTests
                            Load(f, c)
                            Assert.Empty(Click(f.SimpleButton1))
                            Assert.Equal({"Survey", "Site Works", "  Excavation", "  Backfill", "Structure", "  Footings", "  Columns"}, Tree(f))
+                           ' A second click adds no task twice.
+                           Assert.Empty(Click(f.SimpleButton1))
+                           Assert.Equal({"Survey", "Site Works", "  Excavation", "  Backfill", "Structure", "  Footings", "  Columns"}, Tree(f))
                            Assert.Empty(Click(f.cmdClose))
                            Assert.True(f.IsDisposed)
                            Assert.DoesNotContain(f, Application.OpenForms.Cast(Of Form))
