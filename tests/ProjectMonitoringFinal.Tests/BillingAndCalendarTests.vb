@@ -239,6 +239,8 @@ Public Class BillingAndCalendarTests
                            Assert.NotEqual(Guid.Empty, CType(row("ID"), Guid))
                            Assert.Equal(UserId, CType(row("USERID"), Guid))
                            Assert.Equal(#12/29/2012 10:00:00 AM#, CDate(row("STARTTIME")))
+                           ' Moving on to other days before saving keeps the new appointment.
+                           Raise(f.SchedulerControl1, "OnKeyDown", New KeyEventArgs(Keys.Right))
                            Assert.Equal({"Successfully saved"}, AppFixture.MessagesOf(Sub() f.cmdSave.PerformClick()))
                            f.Close()
                            f = Open(Of frmMyCalendar)()

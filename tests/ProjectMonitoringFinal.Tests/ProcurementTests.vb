@@ -69,15 +69,17 @@ Public Class ProcurementTests
             Sub()
                 f.cboProject.EditValue = Project
                 f.txtFrom.EditValue = #1/8/2027#
-                f.txtTo.EditValue = #1/12/2027#
+                f.txtTo.EditValue = #1/16/2027#
                 WhenShown(Of frmJobTaskLookup)(
                     Sub(lookup)
                         Dim grid = GridOf(lookup.TreeList1)
-                        Assert.Equal({"Earthworks", "Grading", "Roofing", "Trusses"}, Names(grid))
+                        Assert.Equal({"Earthworks", "Grading", "Roofing", "Trusses", "Sheets"}, Names(grid))
                         Assert.Equal({"Earthworks", "Roofing"}, Names(grid, True))
                         Assert.False(Edit(grid, "Roofing", "SELECTED", True))
                         Assert.True(Edit(grid, "Grading", "SELECTED", True))
                         Assert.True(Edit(grid, "Trusses", "SELECTED", True))
+                        Assert.True(Edit(grid, "Sheets", "SELECTED", True))
+                        Assert.True(Edit(grid, "Sheets", "SELECTED", False))
                         lookup.cmdSelect.PerformClick()
                     End Sub)
                 f.cmdLoadTasks.PerformClick()
@@ -121,7 +123,12 @@ Public Class ProcurementTests
                            Assert.Contains("30.00", CStr(Cell(RowOf(grid, "Trusses"), "TaskPercentage").FormattedValue))
                            Assert.True(Edit(grid, "Trusses", "TaskPercentage", "45"))
                        End Sub)
-        Assert.Equal({"Successfully updated"}, AppFixture.MessagesOf(Sub() f.cmdSave.PerformClick()))
+        ' Picking another subcontractor after the load leaves the edits with the loaded one.
+        Assert.Equal({"Successfully updated"}, AppFixture.MessagesOf(
+            Sub()
+                f.cboSubcontractors.EditValue = New Guid("B5000000-0000-0000-0000-000000000002")
+                f.cmdSave.PerformClick()
+            End Sub))
         Assert.Equal(0.45D, CDec(Scalar("SELECT PERCENTAGE FROM tblProjectsDetailsSubCon WHERE TASK_REFERENCE = 'E1300000-0000-0000-0000-000000000015' AND SUBCON_INDEXER = @p0", Reyes)))
         AppFixture.Run(Sub() f.Close())
     End Sub
