@@ -143,6 +143,9 @@ Public Class BoqTests
                            Assert.Equal({"TaskCode", "Name", "Resources"}, g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Name))
                            Assert.Equal({"TaskCode", "Job Name", "Assign To"}, g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
                            Assert.Equal(0, g.Rows.Count)
+                           ' With no task active, Add Item opens no lookup.
+                           ClickLink(f.lnkAddRawItem)
+                           Assert.Empty(Application.OpenForms.OfType(Of frmLookup))
                            Assert.Equal({"Materials", "Equipment", "Labor", "Sub Con"}, f.XtraTabControl1.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
                            f.Close()
                        End Sub)
