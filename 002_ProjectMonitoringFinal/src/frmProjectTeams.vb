@@ -110,7 +110,8 @@ Public Class frmProjectTeams
       End If
       trans.Commit()
       ' This runs only after every statement has succeeded. If any statement fails, the uncommitted
-      ' work is rolled back when the connection closes and the rows keep their pending states for the next save.
+      ' work is rolled back when the connection closes and the rows keep their pending states for
+      ' the next save.
       tbl.AcceptChanges()
       MsgBox("Successfully saved", MsgBoxStyle.Information)
     Catch ex As Exception
