@@ -356,9 +356,6 @@ Partial Public Class frmProject
 EndSub:
             Catch ex As Exception
                 MsgBox(ex.ToString, MsgBoxStyle.Critical)
-                ' After any error sIndexer is cleared, so the next save looks up an empty key,
-                ' finds no row and treats the form as a new project with a fresh GUID.
-                sIndexer = ""
             Finally
                 ' Closing the connection with the transaction still open discards its uncommitted
                 ' work; this is the only path that ends it after an exception.

@@ -306,6 +306,14 @@ Public Class ListsAndProjectTests
                            Assert.Equal({"Successfully saved"}, Save(f))
                            Assert.Equal(start.AddDays(10), taskEnd(k))
                            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tblProjectHolidayWeather WHERE DESCRIPTION = 'Rain'")))
+
+                           ' A Save that fails keeps the key: the next one updates the same project.
+                           AddEvent(f.GridView1, "Clash", start.AddDays(40))
+                           Execute("INSERT INTO tblProjectHolidayWeather (INDEXER, DESCRIPTION) VALUES (@p0, 'T10 Clash')", Rows(f.GridView1).Single(Function(r) r.RowState = DataRowState.Added)("INDEXER"))
+                           Assert.StartsWith("System.Data.SqlClient.SqlException", Save(f).Single)
+                           Execute("DELETE FROM tblProjectHolidayWeather WHERE DESCRIPTION = 'T10 Clash'")
+                           Assert.Equal({"Successfully saved"}, Save(f))
+                           Assert.Equal(k, Key(f))
                            f.Close()
                        End Sub)
     End Sub
