@@ -387,6 +387,7 @@ Module Globals
                     cmd.CommandText = "UPDATE tblPettyCashReplinishMaster SET PRINTED=1 WHERE INDEXER=@INDEXER"
                     cmd.ExecuteNonQuery()
                 Case Globals.DOCTYPE.ADVANCES_Request
+                    cmd.CommandText = "UPDATE tblAdvancesRequestMaster SET PRINTED=1 WHERE INDEXER=@INDEXER"
                     cmd.ExecuteNonQuery()
                 Case Globals.DOCTYPE.CASHADVANCE_Replinish
                     cmd.CommandText = "UPDATE tblCashAdvanceReplinishMaster SET PRINTED=1 WHERE INDEXER=@INDEXER"
