@@ -278,9 +278,8 @@ Partial Public Class frmJobDetails
             row.Item("AUNITPRICE") = 0.0
             row.Item("AAMOUNT") = 0.0
             ' The new row takes the active task's Id so it matches the TASK_REFERENCE filter set
-            ' in ActiveTaskChanged and stays visible. This needs a task to be active when a row is
-            ' added.
-            row.Item("TASK_REFERENCE") = UltraGanttView1.ActiveTask.Id
+            ' in ActiveTaskChanged and stays visible. With no task active the row takes no task.
+            If UltraGanttView1.ActiveTask IsNot Nothing Then row.Item("TASK_REFERENCE") = UltraGanttView1.ActiveTask.Id
         End If
     End Sub
 
@@ -301,7 +300,7 @@ Partial Public Class frmJobDetails
             row.Item("AUNITPRICE") = 0.0
             row.Item("AAMOUNT") = 0.0
             row.Item("TYPE") = "Materials"
-            row.Item("TASK_REFERENCE") = UltraGanttView1.ActiveTask.Id
+            If UltraGanttView1.ActiveTask IsNot Nothing Then row.Item("TASK_REFERENCE") = UltraGanttView1.ActiveTask.Id
         End If
     End Sub
 
@@ -344,7 +343,7 @@ Partial Public Class frmJobDetails
             row.Item("AAMOUNT") = 0.0
             ' Tags the row with the active task so it passes the TASK_REFERENCE filter, as for
             ' equipment.
-            row.Item("TASK_REFERENCE") = UltraGanttView1.ActiveTask.Id
+            If UltraGanttView1.ActiveTask IsNot Nothing Then row.Item("TASK_REFERENCE") = UltraGanttView1.ActiveTask.Id
         End If
     End Sub
 

@@ -21,11 +21,12 @@ Partial Public Class frmJobDetails
 
             ' One row with AQUANTITY above zero blocks the whole delete; the check finishes before
             ' any material row is written to the database.
-            For Each row As DataRow In PROJECT_MATERIALS.sprLoadProjectMaterialsSection.Rows
+            For Each row As DataRow In PROJECT_MATERIALS.sprLoadProjectMaterialsSection.Select()
                 If row.RowState <> DataRowState.Deleted Then
                     If row("AQUANTITY") > 0 Then
                         MsgBox("Cannot delete this, already in used.", MsgBoxStyle.Information)
                         trans.Rollback()
+                        PROJECT_MATERIALS.sprLoadProjectMaterialsSection.RejectChanges()
                         Exit Sub
                     Else
                         row.Delete()
@@ -68,13 +69,15 @@ Partial Public Class frmJobDetails
                 Next
             End If
 
-            For Each row As DataRow In PROJECT_EQUIPMENT.sprLoadProjectEquipmentSection.Rows
+            For Each row As DataRow In PROJECT_EQUIPMENT.sprLoadProjectEquipmentSection.Select()
                 If row.RowState <> DataRowState.Deleted Then
                     If row("AQUANTITY") > 0 Then
                         MsgBox("Cannot delete this, already in used.", MsgBoxStyle.Information)
                         ' Material rows may already be flagged in this transaction; the rollback
                         ' undoes them too, so no section is left half marked.
                         trans.Rollback()
+                        PROJECT_MATERIALS.sprLoadProjectMaterialsSection.RejectChanges()
+                        PROJECT_EQUIPMENT.sprLoadProjectEquipmentSection.RejectChanges()
                         Exit Sub
                     Else
 
@@ -110,7 +113,7 @@ Partial Public Class frmJobDetails
 
             ' Labour and subcontractor rows have no usage check, so every row not yet deleted is
             ' marked.
-            For Each row As DataRow In PROJECT_LABOR.sprLoadProjectLaborSection.Rows
+            For Each row As DataRow In PROJECT_LABOR.sprLoadProjectLaborSection.Select()
                 If row.RowState <> DataRowState.Deleted Then
                     row.Delete()
 
@@ -141,7 +144,7 @@ Partial Public Class frmJobDetails
                 Next
             End If
 
-            For Each row As DataRow In SUBCON_SECTION.sprLoadProjectSubConSection.Rows
+            For Each row As DataRow In SUBCON_SECTION.sprLoadProjectSubConSection.Select()
                 If row.RowState <> DataRowState.Deleted Then
                     row.Delete()
 
@@ -313,6 +316,6 @@ Partial Public Class frmJobDetails
         _r("BAMOUNT") = 0.0
         _r("AAMOUNT") = 0.0
         ' Links the new subcontractor row to the task selected in the Gantt view.
-        _r("TASK_REFERENCE") = UltraGanttView1.ActiveTask.Id
+        If UltraGanttView1.ActiveTask IsNot Nothing Then _r("TASK_REFERENCE") = UltraGanttView1.ActiveTask.Id
     End Sub
 End Class

@@ -289,7 +289,12 @@ Public Class BoqTests
     Public Sub NewItemRows_AddEquipmentLabourAndSubconLinesToTheActiveTask_TheNavigatorAMaterialLine()
         Dim c = NewContract("T12 New Rows")
         AppFixture.Run(Sub()
-                           Dim f = Boq(c("T12 New Rows"))
+                           ' Before any task is there a new line takes none.
+                           Dim f = Boq()
+                           NewRow(f.gridSubcon)
+                           Assert.True(IsDBNull(f.viewSubCon.GetDataRow(f.viewSubCon.FocusedRowHandle)("TASK_REFERENCE")))
+                           f.Close()
+                           f = Boq(c("T12 New Rows"))
                            SelectTask(f, "Slab")
                            NewRow(f.gridMaterials, "+")
                            Dim mat = f.viewMaterials.GetDataRow(f.viewMaterials.FocusedRowHandle)
@@ -404,8 +409,23 @@ Public Class BoqTests
         Dim flagged = Function() {"tblProjectsDetails", "tblProjectsDetailsEquipments", "tblProjectsDetailsLabor", "tblProjectsDetailsSubCon"}.
             Select(Function(t) CInt(Scalar("SELECT COUNT(*) FROM " & t & " WHERE MASTER_ID = @p0 AND DELFLAG = 1", p))).ToArray
         Assert.Equal({0, 0, 0, 0}, flagged())
+        ' An equipment line in use, met after the materials: the materials stay, and a Save flags none of them.
         Execute("UPDATE tblProjectsDetails SET AQUANTITY = 0 WHERE MASTER_ID = @p0", p)
+        Execute("UPDATE tblProjectsDetailsEquipments SET AQUANTITY = 1 WHERE MASTER_ID = @p0", p)
         AppFixture.Run(Sub() f.cmdLoad.PerformClick())
+        Assert.Equal({"Are you sure you want to delete all the details?", "Cannot delete this, already in used."}, AppFixture.MessagesOf(Sub() f.cmdDelete.PerformClick()))
+        Assert.Equal({"Successfully saved"}, AppFixture.MessagesOf(Sub() f.cmdSave.PerformClick()))
+        Assert.Equal({0, 0, 0, 0}, flagged())
+        ' A labour line added and not saved goes with the rest.
+        Execute("UPDATE tblProjectsDetailsEquipments SET AQUANTITY = 0 WHERE MASTER_ID = @p0", p)
+        AppFixture.Run(Sub()
+                           f.cmdLoad.PerformClick()
+                           Pump()
+                           SelectTask(f, "Slab")
+                           NewRow(f.gridLabor)
+                           Edit(f.gridLabor, 0, "DESCRIPTION", "Foreman")
+                           f.viewLabor.UpdateCurrentRow()
+                       End Sub)
         Assert.Equal({"Are you sure you want to delete all the details?", "Successfully deleted"}, AppFixture.MessagesOf(Sub() f.cmdDelete.PerformClick()))
         Assert.Equal({2, 1, 1, 1}, flagged())
         AppFixture.Run(Sub()
